@@ -1,0 +1,441 @@
+Partial Public Class Form3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' Both hold the last Add selection in matching order: files has bare names and sfile has full
+    ''' paths.
+    ''' </summary>
+    Dim files() As String
+    Dim sfile() As String
+
+
+    Private Sub 删除文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim si As Integer
+        ' SelectedItems(0) throws when no row is selected. The row index doubles as the index into
+        ' both checked lists because ListView1 is rebuilt from them in the same order.
+        si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
+        Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
+        ' The file is deleted before any list changes. If Delete throws, the lists still match the
+        ' disk.
+        myfileg.Delete()
+        Dim delName As Object = CheckedListBox2.Items.Item(si)
+        Dim delPath As Object = CheckedListBox3.Items.Item(si)
+        ' Remove by value drops the first equal entry. With duplicate names or paths, the entry
+        ' removed may not be the one at si.
+        CheckedListBox2.Items.Remove(delName)
+        CheckedListBox3.Items.Remove(delPath)
+
+        ' Form1 keeps a mirror of both lists. Every add and delete must touch both forms to keep
+        ' them the same.
+        Form1.CheckedListBox2.Items.Remove(delName)
+        Form1.CheckedListBox3.Items.Remove(delPath)
+        ComboBox1.BeginUpdate()
+        Form1.ToolStripComboBox1.BeginUpdate()
+        ComboBox1.Items.Clear()
+        Form1.ToolStripComboBox1.Items.Clear()
+        ' ListView1 is cleared and refilled so that row i again lines up with item i of
+        ' CheckedListBox2 and CheckedListBox3.
+        ListView1.Items.Clear()
+        For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+            Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
+            ' The ^ binds before /, so this is Length / 1048576: 3,670,016 bytes gives 3.5, shown
+            ' as "3.5M".
+            Dim myfilg As Double = myfilh.Length / 1024 ^ 2
+            ' Format returns a string that is converted back to Double. This trims to two decimals
+            ' and drops the bare trailing point: 5 formats as "5." and shows as "5M", and 0.25
+            ' formats as ".25" and shows as "0.25M".
+            myfilg = Format(myfilg, ".##")
+            ListView1.Items.Add(i + 1)
+            ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
+            ListView1.Items(i).SubItems.Add(myfilg & "M")
+            ComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
+            Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
+        Next
+        Form1.ToolStripComboBox1.EndUpdate()
+
+        ComboBox1.EndUpdate()
+    End Sub
+
+    Private Sub 转存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim sfileg As String
+        Dim si As Integer
+        si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
+        With SaveFileDialog1
+            .Title = "保存文件！"
+            .Filter = "音频文件(*.mp3;*.wav;*.wma)|*.mp3;*.wav;*.wma|所有文件(*.*)|*.*"
+            .AddExtension = True
+            .FileName = System.IO.Path.GetFileName(CheckedListBox3.Items(si))
+            .CheckPathExists = True
+        End With
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            sfileg = SaveFileDialog1.FileName
+            If sfileg <> "" Then
+                Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
+                ' CopyTo without an overwrite flag raises IOException if the target exists, even
+                ' after the dialog's overwrite prompt.
+                myfileg.CopyTo(sfileg)
+            End If
+        End If
+    End Sub
+
+
+    Private Sub 添加ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        With OpenFileDialog1
+            .Multiselect = True
+            .CheckFileExists = True
+            .Title = "打开音频文件"
+            .Filter = "音频文件(mp3)|*.wav;*.mp3;*.wma;*.au;*.aif|所有文件(*.*)|*.*"
+
+        End With
+        If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel) Then
+            Return
+        End If
+        ' FileNames and SafeFileNames come back in the same order with the same length, so
+        ' sfile(i) is the full path of files(i).
+        sfile = OpenFileDialog1.FileNames
+        files = OpenFileDialog1.SafeFileNames
+        ' Names and paths are appended together, locally and on Form1, so all four lists grow in
+        ' step.
+        For i As Integer = 0 To files.Count - 1 Step 1
+            CheckedListBox2.Items.Add(files(i))
+            CheckedListBox3.Items.Add(sfile(i))
+            Form1.CheckedListBox2.Items.Add(files(i))
+            Form1.CheckedListBox3.Items.Add(sfile(i))
+        Next
+
+        ComboBox1.BeginUpdate()
+        Form1.ToolStripComboBox1.BeginUpdate()
+
+        ListView1.Items.Clear()
+        For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+            Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
+            Dim myfilg As Double = myfilh.Length / 1024 ^ 2
+            myfilg = Format(myfilg, ".##")
+            ListView1.Items.Add(i + 1)
+            ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
+            ListView1.Items(i).SubItems.Add(myfilg & "M")
+        Next
+
+        Form1.ToolStripComboBox1.EndUpdate()
+        ComboBox1.EndUpdate()
+    End Sub
+
+    Private Sub 播放所选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Only the first checked row is started. Its index is stored in Form1.Label3 for the
+        ' playlist handlers.
+        For j As Integer = 0 To ListView1.Items.Count - 1
+            If ListView1.Items(j).Checked = True Then
+                CheckedListBox2.SelectedIndex = j
+                Form1.CheckedListBox2.SelectedIndex = j
+                Form1.AxWindowsMediaPlayer1.URL = CheckedListBox3.Items.Item(j)
+                Form1.Label3.Text = j
+                Exit For
+            End If
+
+        Next
+        Try
+            ' Form1's list is assumed to share indices with ListView1. SelectedItems(0) throws
+            ' when no row is selected. The checks are set before that point, so only the selection
+            ' change is skipped.
+            For i As Integer = 0 To ListView1.Items.Count - 1
+                If ListView1.Items(i).Checked = True Then
+                    Form1.CheckedListBox2.SetItemChecked(i, True)
+                End If
+            Next
+            Form1.CheckedListBox2.SelectedIndex = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
+        Catch ex As Exception
+
+        End Try
+
+        Form1.Timer9.Enabled = True
+        Form1.Timer3.Enabled = False
+        Form1.Timer2.Enabled = True
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim si As Integer
+        ' si stays 0 when nothing is checked.
+        For i As Integer = 0 To CheckedListBox1.Items.Count - 1
+            If CheckedListBox1.GetItemCheckState(i) = CheckState.Checked Then
+                si = i
+                Exit For
+            End If
+        Next
+        ' The menu shows at most five playlists. With zero or more than five checked, no branch
+        ' runs and the items keep their previous text and visibility.
+        Dim sg As Integer = CheckedListBox1.CheckedItems.Count
+        If sg = 1 Then
+            ' Texts are taken from the sg items starting at si. This expects the checked playlists
+            ' to sit next to each other.
+            ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
+            ToolStripMenuItem2.Visible = True
+            ToolStripMenuItem3.Visible = False
+            ToolStripMenuItem4.Visible = False
+            ToolStripMenuItem5.Visible = False
+            ToolStripMenuItem6.Visible = False
+        ElseIf sg = 2 Then
+            ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
+            ToolStripMenuItem2.Visible = True
+            ToolStripMenuItem3.Text = CheckedListBox1.Items(si + 1)
+            ToolStripMenuItem3.Visible = True
+            ToolStripMenuItem4.Visible = False
+            ToolStripMenuItem5.Visible = False
+            ToolStripMenuItem6.Visible = False
+        ElseIf sg = 3 Then
+            ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
+            ToolStripMenuItem2.Visible = True
+
+            ToolStripMenuItem3.Text = CheckedListBox1.Items(si + 1)
+            ToolStripMenuItem3.Visible = True
+
+            ToolStripMenuItem4.Text = CheckedListBox1.Items(si + 2)
+            ToolStripMenuItem4.Visible = True
+
+            ToolStripMenuItem5.Visible = False
+            ToolStripMenuItem6.Visible = False
+        ElseIf sg = 4 Then
+            ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
+            ToolStripMenuItem2.Visible = True
+
+            ToolStripMenuItem3.Text = CheckedListBox1.Items(si + 1)
+            ToolStripMenuItem3.Visible = True
+
+            ToolStripMenuItem4.Text = CheckedListBox1.Items(si + 2)
+            ToolStripMenuItem4.Visible = True
+
+            ToolStripMenuItem5.Text = CheckedListBox1.Items(si + 3)
+            ToolStripMenuItem5.Visible = True
+
+            ToolStripMenuItem6.Visible = False
+        ElseIf sg = 5 Then
+            ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
+            ToolStripMenuItem2.Visible = True
+
+            ToolStripMenuItem3.Text = CheckedListBox1.Items(si + 1)
+            ToolStripMenuItem3.Visible = True
+
+            ToolStripMenuItem4.Text = CheckedListBox1.Items(si + 2)
+            ToolStripMenuItem4.Visible = True
+
+            ToolStripMenuItem5.Text = CheckedListBox1.Items(si + 3)
+            ToolStripMenuItem5.Visible = True
+
+            ToolStripMenuItem6.Text = CheckedListBox1.Items(si + 4)
+            ToolStripMenuItem6.Visible = True
+
+        End If
+        Try
+            ' The item for the currently selected playlist is disabled so tracks are not appended
+            ' to it from this menu.
+            If CheckedListBox1.SelectedIndex = si Then
+                ToolStripMenuItem2.Enabled = False
+                ToolStripMenuItem3.Enabled = True
+                ToolStripMenuItem4.Enabled = True
+                ToolStripMenuItem5.Enabled = True
+                ToolStripMenuItem6.Enabled = True
+            ElseIf CheckedListBox1.SelectedIndex = si + 1 Then
+                ToolStripMenuItem3.Enabled = False
+                ToolStripMenuItem2.Enabled = True
+                ToolStripMenuItem4.Enabled = True
+                ToolStripMenuItem5.Enabled = True
+                ToolStripMenuItem6.Enabled = True
+            ElseIf CheckedListBox1.SelectedIndex = si + 2 Then
+                ToolStripMenuItem4.Enabled = False
+                ToolStripMenuItem3.Enabled = True
+                ToolStripMenuItem2.Enabled = True
+                ToolStripMenuItem5.Enabled = True
+                ToolStripMenuItem6.Enabled = True
+            ElseIf CheckedListBox1.SelectedIndex = si + 3 Then
+                ToolStripMenuItem5.Enabled = False
+                ToolStripMenuItem3.Enabled = True
+                ToolStripMenuItem4.Enabled = True
+                ToolStripMenuItem2.Enabled = True
+                ToolStripMenuItem6.Enabled = True
+            ElseIf CheckedListBox1.SelectedIndex = si + 4 Then
+                ToolStripMenuItem6.Enabled = False
+                ToolStripMenuItem3.Enabled = True
+                ToolStripMenuItem4.Enabled = True
+                ToolStripMenuItem5.Enabled = True
+                ToolStripMenuItem2.Enabled = True
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' ListView1 is assumed to have one row per CheckedListBox2 item. Both are checked together
+        ' so the playlist handlers see the same set.
+        If CheckedListBox2.Items.Count > 0 Then
+            For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                CheckedListBox2.SetItemChecked(i, True)
+                ListView1.Items(i).Checked = True
+
+            Next
+        End If
+    End Sub
+
+    Private Sub 全取消ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If CheckedListBox2.Items.Count > 0 Then
+            For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                CheckedListBox2.SetItemChecked(i, False)
+                ListView1.Items(i).Checked = False
+            Next
+        End If
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs)
+
+        ' Each playlist is a pair of files under the folder in Form1.ListBox1's first item.
+        ' "<name>2.txt" gets track names and "<name>3.txt" gets full paths, one per line, so line
+        ' n of one matches line n of the other.
+        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "2.txt"
+        ' The index of the track last started by the play handler. The conversion from label text
+        ' throws if the label is empty or not a number.
+        Dim pr As Integer = Form1.Label3.Text
+        Dim fInfo As New System.IO.FileInfo(ggh)
+        If fInfo.Exists() = True Then
+            Using wrf As New System.IO.StreamWriter(ggh, True)
+                ' With nothing checked, only the playing track is appended. Otherwise every
+                ' checked track is appended in list order.
+                If CheckedListBox2.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(ListView1.Items.Item(pr).SubItems(1).Text)
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox2.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+
+        ElseIf fInfo.Exists = False Then
+            ' CreateText needs the playlist folder to exist already. Only the file itself is
+            ' created.
+            Using wrf As System.IO.StreamWriter = fInfo.CreateText
+                If CheckedListBox2.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(ListView1.Items.Item(pr).SubItems(1).Text)
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox2.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+        End If
+
+
+        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "3.txt"
+
+        fInfo = New System.IO.FileInfo(ggh)
+        If fInfo.Exists() = True Then
+            Using wrf As New System.IO.StreamWriter(ggh, True)
+                ' This tests ListView1's checks while the names file above tested
+                ' CheckedListBox2's. The two files stay line-aligned only while both sets of
+                ' checks agree, as the check-all and uncheck-all handlers keep them.
+                If ListView1.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(CheckedListBox3.Items(pr))
+                ElseIf ListView1.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox3.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+
+        ElseIf fInfo.Exists = False Then
+            Using wrf As System.IO.StreamWriter = fInfo.CreateText
+                If ListView1.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(CheckedListBox3.Items(pr))
+                ElseIf ListView1.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox3.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+        End If
+    End Sub
+
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As EventArgs)
+        ' Same as ToolStripMenuItem2_Click, but for the playlist named on ToolStripMenuItem3.
+        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "2.txt"
+        Dim pr As Integer = Form1.Label3.Text
+        Dim fInfo As New System.IO.FileInfo(ggh)
+        If fInfo.Exists() = True Then
+            Using wrf As New System.IO.StreamWriter(ggh, True)
+                If CheckedListBox2.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(ListView1.Items.Item(pr).SubItems(1).Text)
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox2.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+
+        ElseIf fInfo.Exists = False Then
+            Using wrf As System.IO.StreamWriter = fInfo.CreateText
+                If CheckedListBox2.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(ListView1.Items.Item(pr).SubItems(1).Text)
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox2.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+        End If
+        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "3.txt"
+        fInfo = New System.IO.FileInfo(ggh)
+        If fInfo.Exists() = True Then
+            Using wrf As New System.IO.StreamWriter(ggh, True)
+                If ListView1.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(CheckedListBox3.Items(pr))
+                ElseIf ListView1.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox3.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+
+        ElseIf fInfo.Exists = False Then
+            Using wrf As System.IO.StreamWriter = fInfo.CreateText
+                If ListView1.CheckedItems.Count = 0 Then
+                    wrf.WriteLine(CheckedListBox3.Items(pr))
+                ElseIf ListView1.CheckedItems.Count > 0 Then
+                    For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
+                        If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
+                            wrf.WriteLine(CheckedListBox3.Items(j))
+                        End If
+                    Next
+                End If
+                wrf.Close()
+            End Using
+        End If
+    End Sub
+
+End Class
