@@ -2,14 +2,14 @@ Partial Public Class Form1
   Inherits System.Windows.Forms.Form
 
   '定义画笔
-  Dim mp As Drawing.Pen
+  Dim mp As New Drawing.Pen(Color.Fuchsia)
   ''' <summary>
   ''' Pens and brushes are used by Form1_Paint for the title band and borders.
   ''' </summary>
-  Dim mp0 As Drawing.Pen
-  Dim mp1 As Drawing.Pen
-  Dim br0 As SolidBrush
-  Dim br1 As SolidBrush
+  Dim mp0 As New Drawing.Pen(Color.Magenta)
+  Dim mp1 As New Drawing.Pen(Color.FromArgb(255, 128, 255))
+  Dim br0 As New SolidBrush(Color.FromArgb(192, 255, 255))
+  Dim br1 As New SolidBrush(Color.FromArgb(192, 255, 192))
   '窗体移动
   Dim mouse_offset As Point
 
@@ -69,7 +69,7 @@ Partial Public Class Form1
   Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
   Friend WithEvents RadioButton10 As System.Windows.Forms.RadioButton
 
-  Private Sub Form1_Move(sender As Object, e As EventArgs)
+  Private Sub Form1_Move(sender As Object, e As EventArgs) Handles Me.Move
     If Form5.Visible = True Then
       If RadioButton4.Checked = True Then
         If ToolStrip2.Visible = True Then
@@ -90,7 +90,7 @@ Partial Public Class Form1
   End Sub
 
   '定义窗体模式
-  Private Sub Form1_Paint(sender As Object, e As PaintEventArgs)
+  Private Sub Form1_Paint(sender As Object, e As PaintEventArgs) Handles Me.Paint
     ' Paints a 10 px band and a 13 px band across the top with a line at y = 23. Each edge gets a
     ' two-pixel border, the outer line in mp0 and the inner in mp1.
     Dim g As Graphics = Me.CreateGraphics
@@ -106,7 +106,7 @@ Partial Public Class Form1
   End Sub
 
   '进度提示
-  Private Sub TrackBar3_Scroll(sender As Object, e As EventArgs)
+  Private Sub TrackBar3_Scroll(sender As Object, e As EventArgs) Handles TrackBar3.Scroll
     AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = TrackBar3.Value
     ' The percentage is truncated, not rounded. For example, 90 of 240 shows 37%.
     Dim pr = TrackBar3.Value / TrackBar3.Maximum
@@ -148,11 +148,11 @@ Partial Public Class Form1
     End If
   End Sub
 
-  Private Sub 关闭ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub 关闭ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 关闭ToolStripMenuItem.Click
     Me.Close()
   End Sub
 
-  Private Sub 最小化ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub 最小化ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 最小化ToolStripMenuItem.Click
     ' Opacity is reset so the window is not still faded when restored from the tray.
     Me.Visible = False
     NotifyIcon1.Visible = True
@@ -160,22 +160,22 @@ Partial Public Class Form1
     Me.Opacity = 1
   End Sub
 
-  Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
     Me.Opacity = 0.9
   End Sub
 
-  Private Sub 不透明ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub 不透明ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 不透明ToolStripMenuItem.Click
     Me.Opacity = 1
   End Sub
-  Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
     Me.Opacity = 0.8
   End Sub
 
-  Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
     Me.Opacity = 0.5
   End Sub
 
-  Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
     Me.Opacity = 0.2
   End Sub
 
@@ -185,7 +185,7 @@ Partial Public Class Form1
     NotifyIcon1.Visible = True
   End Sub
 
-  Private Sub 迷你模式ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub 迷你模式ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 迷你模式ToolStripMenuItem.Click
     NotifyIcon1.Visible = True
     Try
       If AxWindowsMediaPlayer1.playState = 3 Then
@@ -231,7 +231,7 @@ Partial Public Class Form1
     ToolStripButton11.Visible = True
   End Sub
 
-  Private Sub 正常模式ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+  Private Sub 正常模式ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 正常模式ToolStripMenuItem.Click
     ' Timers 5 to 8 belong to mini mode and are all stopped on return to normal mode.
     NotifyIcon1.Visible = False
     Timer5.Enabled = False
@@ -341,7 +341,7 @@ Partial Public Class Form1
     End Try
   End Sub
 
-  Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs)
+  Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
     AxWindowsMediaPlayer1.settings.volume = TrackBar1.Value
     ' Media Player volume runs from 0 to 100, so the percentage shown equals the slider value.
     Dim pr = TrackBar1.Value / 100
@@ -483,7 +483,7 @@ Partial Public Class Form1
     End If
   End Sub
 
-  Private Sub AxWindowsMediaPlayer1_PlayStateChange(sender As Object, e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent)
+  Private Sub AxWindowsMediaPlayer1_PlayStateChange(sender As Object, e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
     If AxWindowsMediaPlayer1.playState = 3 Then
       ' ToolStrip2.Visible acts as the mode flag: visible means normal mode with buttons 15/16,
       ' hidden means mini mode with buttons 7/8.

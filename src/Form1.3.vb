@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 #Region "窗体菜单"
-    Private Sub 显示列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 显示列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示列表ToolStripMenuItem.Click
         ' Closing Form3 disposes its default instance, and the next reference creates a fresh one.
         ' That is why every list is copied in again each time the window opens.
         Form3.Show()
@@ -66,7 +66,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub 关闭列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关闭列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关闭列表ToolStripMenuItem.Click, ToolStripButton24.Click
         Form3.Close()
         显示列表ToolStripMenuItem1.Visible = True
         关闭列表ToolStripMenuItem1.Visible = False
@@ -76,7 +76,7 @@ Partial Public Class Form1
         ToolStripButton24.Visible = False
     End Sub
 
-    Private Sub 显示窗口歌词ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 显示窗口歌词ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示窗口歌词ToolStripMenuItem.Click
         Form5.Show()
         Form5.Timer13.Enabled = True
         ' RadioButton4 selects the compact lyrics panel placed beside the main window. Otherwise a
@@ -162,7 +162,7 @@ Partial Public Class Form1
         关闭窗口歌词ToolStripMenuItem.Visible = True
     End Sub
 
-    Private Sub 关闭窗口歌词ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关闭窗口歌词ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关闭窗口歌词ToolStripMenuItem.Click
         Form5.Close()
         Me.RadioButton10.Checked = True
         Me.RadioButton11.Checked = False
@@ -174,36 +174,36 @@ Partial Public Class Form1
         关闭窗口歌词ToolStripMenuItem.Visible = False
     End Sub
 
-    Private Sub 不循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 不循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 不循环ToolStripMenuItem.Click
         ' With Timer3 off, nothing advances or repeats when a track ends.
         Timer3.Enabled = False
     End Sub
-    Private Sub 单曲循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 单曲循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 单曲循环ToolStripMenuItem.Click
         Me.RadioButton1.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub 列表播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 列表播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 列表播放ToolStripMenuItem.Click
         Me.RadioButton2.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub 列表循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 列表循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 列表循环ToolStripMenuItem.Click
         Me.RadioButton3.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub 播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 播放ToolStripMenuItem.Click
         Try
             Me.AxWindowsMediaPlayer1.Ctlcontrols.play()
             Timer2.Enabled = True
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub 暂停ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 暂停ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 暂停ToolStripMenuItem.Click
         Try
             Me.AxWindowsMediaPlayer1.Ctlcontrols.pause()
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub 停止ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 停止ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 停止ToolStripMenuItem.Click
         Try
             Me.AxWindowsMediaPlayer1.Ctlcontrols.stop()
             ' Timer3 is turned off so the stopped state does not trigger an automatic advance on
@@ -218,7 +218,7 @@ Partial Public Class Form1
     Private Sub Label23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub 上一曲ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 上一曲ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 上一曲ToolStripMenuItem.Click
         If Form3.Visible = True Then
             Form3.Timer1.Enabled = True
         End If
@@ -289,7 +289,7 @@ Partial Public Class Form1
         End If
         RadioButton5.Checked = True
     End Sub
-    Private Sub 下一曲ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 下一曲ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 下一曲ToolStripMenuItem.Click
         If Form3.Visible = True Then
             Form3.Timer1.Enabled = True
         End If
@@ -355,27 +355,27 @@ Partial Public Class Form1
         RadioButton5.Checked = True
     End Sub
 
-    Private Sub 关于随我ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 关于随我ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于随我ToolStripMenuItem.Click
         AboutBox1.Show()
     End Sub
-    Private Sub 增加音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 增加音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 增加音量ToolStripMenuItem.Click
         ' Volume and TrackBar1 move together so the slider matches the player. A TrackBar value
         ' outside its Minimum–Maximum range throws, and this handler has no Catch.
         AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume + 5
         TrackBar1.Value += 5
     End Sub
-    Private Sub 降低音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 降低音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 降低音量ToolStripMenuItem.Click
         AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume - 5
         TrackBar1.Value -= 5
     End Sub
-    Private Sub 静音ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 静音ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 静音ToolStripMenuItem.Click
         AxWindowsMediaPlayer1.settings.mute = True
         ToolStripButton20.Visible = False
         ToolStripButton22.Visible = True
         静音ToolStripMenuItem1.Visible = False
         取消静音ToolStripMenuItem1.Visible = True
     End Sub
-    Private Sub 取消静音ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 取消静音ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取消静音ToolStripMenuItem.Click
         AxWindowsMediaPlayer1.settings.mute = False
         ToolStripButton22.Visible = False
         ToolStripButton20.Visible = True
@@ -488,7 +488,9 @@ Partial Public Class Form1
     End Sub
 #End Region
 #Region "右击菜单控件"
-    Private Sub 打开URLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ' The address typed into 打开URL.
+    Dim file As String
+    Private Sub 打开URLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打开URLToolStripMenuItem.Click
         file = InputBox("请输入网址！", "打开URL！")
         ' InputBox returns an empty string on Cancel, so cancelling does nothing.
         If Len(file) = 0 Then
@@ -502,7 +504,7 @@ Partial Public Class Form1
             Form6.WebBrowser1.Navigate(file)
         End If
     End Sub
-    Private Sub 网上搜歌ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 网上搜歌ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 网上搜歌ToolStripMenuItem.Click
         Dim s As String
         Dim encoder As New _8JZ.Class1
         Dim g As Object

@@ -416,7 +416,7 @@ Partial Public Class Form1
         Me.关闭窗口歌词ToolStripMenuItem.Visible = True
     End Sub
 
-    Private Sub 关闭歌词ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 关闭歌词ToolStripMenuItem.Click
+    Private Sub 关闭歌词ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 关闭歌词ToolStripMenuItem.Click, ToolStripButton23.Click
         Form5.Close()
         Me.RadioButton10.Checked = True
         Me.RadioButton11.Checked = False
@@ -501,14 +501,14 @@ Partial Public Class Form1
     ''' The toolbar buttons and the tray menu items are flipped together so both always show the
     ''' same mute state.
     ''' </summary>
-    Private Sub 静音ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub 静音ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 静音ToolStripMenuItem1.Click
         Me.AxWindowsMediaPlayer1.settings.mute = True
         Me.ToolStripButton20.Visible = False
         Me.ToolStripButton22.Visible = True
         Me.静音ToolStripMenuItem1.Visible = False
         Me.取消静音ToolStripMenuItem1.Visible = True
     End Sub
-    Private Sub 取消静音ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub 取消静音ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 取消静音ToolStripMenuItem1.Click
         Me.AxWindowsMediaPlayer1.settings.mute = False
         Me.ToolStripButton22.Visible = False
         Me.ToolStripButton20.Visible = True
@@ -516,7 +516,7 @@ Partial Public Class Form1
         Me.取消静音ToolStripMenuItem1.Visible = False
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem1.Click
         Dim songName As String
         songName = InputBox("请输入歌名！", "本地歌曲查找。")
         ' InputBox returns an empty string on Cancel, so Cancel and empty input both open nothing.
@@ -538,7 +538,7 @@ Partial Public Class Form1
         Form7.Timer3.Enabled = True
     End Sub
 
-    Private Sub 高级查找ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub 高级查找ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 高级查找ToolStripMenuItem.Click
         ' Timer3 is kept off both before and after Show, so this form opens without starting a
         ' search.
         Form7.Timer3.Enabled = False
@@ -583,7 +583,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as 打开文件ToolStripMenuItem_Click. Keep the two in step.
     ''' </summary>
-    Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton4.Click
         With OpenFileDialog1
             .Multiselect = False
             .CheckFileExists = True

@@ -17,7 +17,7 @@ Partial Public Class Form1
     ''' Previous entry for the compact strip. ToolStripButton14 repeats this logic for the full
     ''' view, so a change here belongs in both.
     ''' </summary>
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
         Dim t As Integer
         Dim w, j As Integer
         If Form3.Visible Then
@@ -93,7 +93,7 @@ Partial Public Class Form1
     ''' Play button of the compact strip. An empty URL means nothing is loaded, so it asks for a
     ''' file instead, and Cancel leaves everything unchanged.
     ''' </summary>
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
         If AxWindowsMediaPlayer1.URL = "" Then
             With OpenFileDialog1
                 .Multiselect = False '是否允许选择多个文件
@@ -128,7 +128,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         Try
             AxWindowsMediaPlayer1.Ctlcontrols.pause()
             ToolStripButton7.Visible = True
@@ -137,7 +137,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Dim t As Integer
         Dim w, j As Integer
         If Form3.Visible Then
@@ -202,7 +202,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Turning Timer9 off makes the next previous or next step by exactly one, ignoring ticks.
     ''' </summary>
-    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Try
             AxWindowsMediaPlayer1.Ctlcontrols.stop()
             ToolStripButton7.Visible = True
@@ -219,7 +219,7 @@ Partial Public Class Form1
     ''' Toggles Form4, placed at a fixed offset of 236, 24 from this window's top-left so it opens
     ''' at the same spot relative to the strip.
     ''' </summary>
-    Private Sub ToolStripDropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripDropDownButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripDropDownButton1.Click
         If Form4.Visible = False Then
             Form4.Show()
             Form4.Size = New Size(18, 130)
@@ -237,7 +237,7 @@ Partial Public Class Form1
     ''' checked does nothing. Option 9 keeps the form running at Opacity 0 with no taskbar entry,
     ''' leaving the tray icon as the way back.
     ''' </summary>
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         If RadioButton7.Checked Then
             Dialog1.Show()
         Else
@@ -258,7 +258,7 @@ Partial Public Class Form1
     ''' Switches to the compact strip: the window is pinned to the screen corner and shrunk to one
     ''' toolbar row of 356 by 25.
     ''' </summary>
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         NotifyIcon1.Visible = True
         Try
             If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
@@ -308,13 +308,13 @@ Partial Public Class Form1
         ToolStripButton11.Visible = True
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Me.TopMost = True
         ToolStripButton1.Visible = False
         ToolStripButton2.Visible = True
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Me.TopMost = False
         ToolStripButton2.Visible = False
         ToolStripButton1.Visible = True
@@ -324,7 +324,7 @@ Partial Public Class Form1
     ''' Back to the full view. Timers 5 to 8 are stopped, the current play state is mapped onto
     ''' buttons 15 and 16, and every compact-only button is hidden.
     ''' </summary>
-    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
         NotifyIcon1.Visible = False
         Timer5.Enabled = False
         Timer6.Enabled = False
@@ -368,7 +368,7 @@ Partial Public Class Form1
     ''' Hides to the tray. Resetting Opacity to 1 undoes the 0 set by close option 9, so making the
     ''' form visible again actually shows it.
     ''' </summary>
-    Private Sub ToolStripButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton21.Click
         Me.Visible = False
         NotifyIcon1.Visible = True
         ShowInTaskbar = False
@@ -379,7 +379,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Always opens a file, unlike the play buttons, which open one only when nothing is loaded.
     ''' </summary>
-    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton13.Click
         With OpenFileDialog1
             .Multiselect = False '是否允许选择多个文件
             .CheckFileExists = True '如果找不到要打开的文件，是否显示警告
@@ -402,7 +402,7 @@ Partial Public Class Form1
     ''' Full-view copy of ToolStripButton6, except Form3.Timer1 is started at the end rather than
     ''' the start.
     ''' </summary>
-    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         Dim t As Integer
         Dim w, j As Integer
 
@@ -473,7 +473,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Full-view play, mirroring ToolStripButton7 but swapping the 15 and 16 pair.
     ''' </summary>
-    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
         If AxWindowsMediaPlayer1.URL = "" Then
             With OpenFileDialog1
                 .Multiselect = False '是否允许选择多个文件
@@ -503,7 +503,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
         Try
             AxWindowsMediaPlayer1.Ctlcontrols.pause()
             ToolStripButton15.Visible = True
@@ -515,7 +515,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Full-view copy of ToolStripButton9.
     ''' </summary>
-    Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton17.Click
         Dim t As Integer
         Dim w, j As Integer
 
@@ -588,7 +588,7 @@ Partial Public Class Form1
     ''' Full-view stop. It clears Timer9 like ToolStripButton10, with the same effect on the next
     ''' step.
     ''' </summary>
-    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton18.Click
         Try
             AxWindowsMediaPlayer1.Ctlcontrols.stop()
             ToolStripButton15.Visible = True
@@ -600,7 +600,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton20.Click
         ' The toolbar pair and the two menu items are swapped together so the mute state shows the
         ' same in both places.
         AxWindowsMediaPlayer1.settings.mute = True
@@ -610,7 +610,7 @@ Partial Public Class Form1
         取消静音ToolStripMenuItem1.Visible = True
     End Sub
 
-    Private Sub ToolStripButton22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton22.Click
         AxWindowsMediaPlayer1.settings.mute = False
         ToolStripButton22.Visible = False
         ToolStripButton20.Visible = True

@@ -15,7 +15,7 @@ Partial Public Class Form1
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripButton19 As System.Windows.Forms.ToolStripButton
 
-    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
         Form5.Show()
         Form5.Timer13.Enabled = True
         ' RadioButton4 selects the layout: a small window docked 307 pixels to the right of the
@@ -93,7 +93,7 @@ Partial Public Class Form1
         关闭窗口歌词ToolStripMenuItem.Visible = True
     End Sub
 
-    Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click
         Form3.Show()
         Form3.Size = New System.Drawing.Size(306, 313)
         显示列表ToolStripMenuItem1.Visible = False
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ToolStrip1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ToolStrip1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStrip1.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right Then
             ' sender is late-bound, so any control on a form can drag the form it is on. The form
             ' is moved so the cursor stays at mouse_offset from its top-left corner; either the
@@ -176,23 +176,23 @@ Partial Public Class Form1
     ''' <summary>
     ''' Only the timer is turned off; the chosen loop mode button stays checked.
     ''' </summary>
-    Private Sub 不再循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 不再循环ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 不再循环ToolStripMenuItem.Click
         Timer3.Enabled = False
     End Sub
-    Private Sub 单曲循环ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 单曲循环ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 单曲循环ToolStripMenuItem1.Click
         ' The checked RadioButton records the loop mode, and Timer3 applies it.
         RadioButton1.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub 顺序播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 顺序播放ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 顺序播放ToolStripMenuItem.Click
         RadioButton2.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub 列表循环ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 列表循环ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 列表循环ToolStripMenuItem1.Click
         RadioButton3.Checked = True
         Timer3.Enabled = True
     End Sub
-    Private Sub DakToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DakToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DakToolStripMenuItem.Click
         With OpenFileDialog1
             ''设置是否可以选择多个文件
             .Multiselect = False

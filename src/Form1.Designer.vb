@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form1
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1748,4 +1764,72 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DakToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打开URLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 列表控制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 歌词控制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 循环模式ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 不循环ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 单曲循环ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 列表播放ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 列表循环ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 播放控制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 声音控制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 增加音量ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 降低音量ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 静音ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 取消静音ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 查找歌曲ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 高级查找ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 网上搜歌ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 网络浏览ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 窗口模式ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 正常模式ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 迷你模式ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 窗体透明度ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 不透明ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 完全透明ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 窗体控制ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 最小化ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 关闭ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 置顶ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 取消置顶ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 关闭设置ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 关于随我ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents TrackBar4 As System.Windows.Forms.TrackBar
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 打开ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 打开文件ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 上一曲ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 下一曲ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 查找ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 退出ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrackBar5 As System.Windows.Forms.TrackBar
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents 单曲循环ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 顺序播放ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 列表循环ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 不再循环ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
 End Class

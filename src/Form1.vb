@@ -33,9 +33,11 @@ Partial Public Class Form1
     Friend WithEvents ToolTip2 As ToolTip
     Friend WithEvents Label2 As Label
 #End Region
+    ' The playlist folder (Base\JBXXHLB\) and the Base\LS folder.
+    Dim dir, dirn As String
 
 
-    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ' Every file under the LS folder of the base folder is deleted for good, bypassing the
         ' Recycle Bin. Subfolders are kept but emptied. This throws if ListBox1 is empty.
@@ -48,7 +50,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Dim rgstrFiles() As String
         rgstrFiles = e.Data.GetData(DataFormats.FileDrop, False)
 
@@ -69,7 +71,7 @@ Partial Public Class Form1
     End Sub
 
   
-    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) = True Then
             e.Effect = DragDropEffects.Move
         Else
@@ -77,7 +79,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' Playlist names go to l10.txt. The selected playlist's list 2 goes to "<name>2.txt" and
         ' its list 3 to "<name>3.txt". Each write overwrites the old file. With no selection, the
@@ -109,7 +111,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Location = New Point(150, 150)
         ' The volume scale of the player runs from 0 to 100.
         AxWindowsMediaPlayer1.settings.volume = 30
@@ -315,7 +317,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub Form1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         ' Only the playing and paused states toggle. Other states are left alone.
         If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
             AxWindowsMediaPlayer1.Ctlcontrols.pause()
@@ -326,7 +328,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         If (e.Button = Windows.Forms.MouseButtons.Left Or e.Button = Windows.Forms.MouseButtons.Right) Then
             ' The window follows the cursor, offset by mouse_offset, so the grab point stays under
             ' the pointer. Either mouse button drags it.
