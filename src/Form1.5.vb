@@ -618,4 +618,30 @@ Partial Public Class Form1
         静音ToolStripMenuItem1.Visible = True
     End Sub
 
+    ''' <summary>
+    ''' Runs with Timer11 while the tray menu is open: the two 歌名 items show the previous and the next
+    ''' track, and a long name scrolls as Timer11 scrolls ToolStripComboBox1.
+    ''' </summary>
+    Private Sub Timer12_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer12.Tick
+        歌名ToolStripMenuItem.Text = 滚动歌名(Label3.Text - 1, TrackBar6)
+        歌名ToolStripMenuItem1.Text = 滚动歌名(Label3.Text + 1, TrackBar7)
+    End Sub
+
+    ' The name of track i, 6 characters of it when longer, moved on one character every 10 ticks
+    ' of the counter. With no track i the item keeps its word 歌名.
+    Private Function 滚动歌名(ByVal i As Integer, ByVal counter As TrackBar) As String
+        If i < 0 Or i >= CheckedListBox2.Items.Count Then Return "歌名"
+        Dim name As String = CheckedListBox2.Items(i)
+        If Len(name) <= 6 Then Return name
+        counter.Maximum = Len(name) * 10
+        If counter.Value >= counter.Maximum - 10 Then counter.Value = 0
+        counter.Value = counter.Value + 1
+        Return Mid(name, Int(counter.Value / 10) + 1, 6)
+    End Function
+
+    ' Where the drag of the borderless window starts, so that Form1_MouseMove and
+    ' ToolStrip1_MouseMove keep the grab point under the pointer.
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, ToolStrip1.MouseDown
+        mouse_offset = PointToClient(sender.PointToScreen(e.Location))
+    End Sub
 End Class

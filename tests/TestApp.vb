@@ -5,7 +5,8 @@ Imports System.Threading
 ''' <summary>
 ''' Runs each test as the program runs: on a UI thread of its own, whose My.Forms default
 ''' instances start new, in a fresh working folder that holds C:/WINDOWS (MONO_IOMAP=all maps
-''' C:\WINDOWS\随我.txt there), so the first start makes that folder the base folder.
+''' C:\WINDOWS\随我.txt there), so the first start makes that folder the base folder. The folder
+''' stays, since Mono's file dialog opens at the last folder used; run.sh removes them all.
 ''' </summary>
 Friend Module TestApp
     Friend Sub Run(ByVal body As Action(Of String))
@@ -30,10 +31,6 @@ Friend Module TestApp
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
         ui.Join()
-        Try
-            Directory.Delete(folder, True)
-        Catch
-        End Try
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -55,7 +52,7 @@ Friend Module TestApp
 
     ''' <summary>
     ''' Answers the next modal dialog (a file dialog, InputBox, message box): types the text in
-    ''' its first text or combo box and presses its accept button; Nothing presses cancel.
+    ''' its first shown text box or editable combo box and presses its accept button; Nothing presses cancel.
     ''' </summary>
     Friend Sub Answer(ByVal text As String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
@@ -77,7 +74,7 @@ Friend Module TestApp
 
     Private Function TextBoxIn(ByVal parent As Control) As Control
         For Each c As Control In parent.Controls
-            If TypeOf c Is TextBox OrElse TypeOf c Is ComboBox Then Return c
+            If c.Visible AndAlso (TypeOf c Is TextBox OrElse TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown) Then Return c
             Dim inner = TextBoxIn(c)
             If inner IsNot Nothing Then Return inner
         Next
