@@ -111,6 +111,15 @@ Partial Public Class Form1
 
     End Sub
 
+    ' Windows raises Load once; Mono raises it again each time it makes the window anew, as
+    ' setting ShowInTaskbar does, and Form1_Load is written to run once.
+    Dim loaded As Boolean
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        If loaded Then Exit Sub
+        loaded = True
+        MyBase.OnLoad(e)
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Location = New Point(150, 150)
         ' The volume scale of the player runs from 0 to 100.
@@ -175,7 +184,7 @@ Partial Public Class Form1
             fi = New FileInfo(dir + "默认3.txt")
             fi.Create().Close()
             fi = New FileInfo(dir + "默认4.txt")
-            fi.Create()
+            fi.Create().Close()
             CheckedListBox1.SelectedIndex = 0
         Else
             If (fi.Exists) Then
@@ -251,7 +260,7 @@ Partial Public Class Form1
 
         fi = New FileInfo(dir + "jy.txt")
         If Not fi.Exists Then
-            fi.Create()
+            fi.Create().Close()
             RadioButton7.Checked = True
         Else
             Using sr As New StreamReader(dir + "jy.txt")
@@ -273,26 +282,26 @@ Partial Public Class Form1
         End If
         fi = New FileInfo(dir + "j.txt")
         If Not fi.Exists Then
-            fi.Create()
+            fi.Create().Close()
 
         End If
 
         fi = New FileInfo(dir + "wy.txt")
         If Not fi.Exists Then
-            fi.Create()
+            fi.Create().Close()
 
         End If
 
 
         fi = New FileInfo(dir + "l1.txt")
         If Not fi.Exists Then
-            fi.Create()
+            fi.Create().Close()
 
         End If
         fi = New FileInfo(dir + "l2.txt")
         If Not fi.Exists Then
 
-            fi.Create()
+            fi.Create().Close()
         End If
 
 

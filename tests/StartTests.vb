@@ -14,4 +14,28 @@ Public Class StartTests
                 Assert.Equal({"默认"}, main.CheckedListBox1.Items.Cast(Of String)())
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CloseKeepsTheListAndEmptiesLS()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.Start()
+                Dim songs = {"甲", "乙", "丙"}.Select(Function(n) TestApp.Wav(Path.Combine(folder, "歌", n & ".wav"), 1)).ToArray()
+                For Each song In songs
+                    main.CheckedListBox2.Items.Add(Path.GetFileNameWithoutExtension(song))
+                    main.CheckedListBox3.Items.Add(song)
+                Next
+                File.WriteAllText(Path.Combine(folder, "LS", "temp.txt"), "x")
+                main.Button9.PerformClick()
+                Assert.True(main.IsDisposed)
+                Assert.Empty(Directory.GetFiles(Path.Combine(folder, "LS")))
+                Assert.Equal({"甲", "乙", "丙"}, File.ReadAllLines(Path.Combine(folder, "JBXXHLB", "默认2.txt")))
+                File.Delete(songs(1))
+                main = TestApp.Start()
+                Assert.Equal({"甲", "丙"}, main.CheckedListBox2.Items.Cast(Of String)())
+                Assert.Equal({songs(0), songs(2)}, main.CheckedListBox3.Items.Cast(Of String)())
+                Assert.Equal({"甲", "丙"}, main.ToolStripComboBox1.Items.Cast(Of String)())
+                Assert.Equal("0", main.Label3.Text)
+            End Sub)
+    End Sub
 End Class

@@ -41,6 +41,31 @@ Friend Module TestApp
         Return My.Forms.Form1
     End Function
 
+    ''' <summary>
+    ''' Starts with the playlist 默认 holding songs of the given names (short WAV files in the
+    ''' folder 歌), as a later start reads it from the JBXXHLB folder.
+    ''' </summary>
+    Friend Function StartWithList(ByVal folder As String, ByVal seconds As Double, ByVal ParamArray names() As String) As Form1
+        Dim lists = Path.Combine(folder, "JBXXHLB")
+        Directory.CreateDirectory(lists)
+        File.WriteAllText(Path.Combine(lists, "l10.txt"), "默认" & vbCrLf)
+        File.WriteAllLines(Path.Combine(lists, "默认2.txt"), names)
+        File.WriteAllLines(Path.Combine(lists, "默认3.txt"), names.Select(Function(n) Wav(Path.Combine(folder, "歌", n & ".wav"), seconds)))
+        Return Start()
+    End Function
+
+    ''' <summary>Raises a control's or timer's event as Windows does, through its On… method.</summary>
+    Friend Sub Raise(ByVal target As Object, ByVal onEvent As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Runs a timer's real Tick handlers once.</summary>
+    Friend Sub Tick(ByVal timer As System.Windows.Forms.Timer, Optional ByVal times As Integer = 1)
+        For i = 1 To times
+            Raise(timer, "OnTick")
+        Next
+    End Sub
+
     ''' <summary>Lets the window messages and the real timers run for a while.</summary>
     Friend Sub Pump(ByVal milliseconds As Integer)
         Dim until = Date.Now.AddMilliseconds(milliseconds)
