@@ -11,7 +11,7 @@ Partial Public Class Form3
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
 
     Dim ggh As String
-    Private Sub 新建列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 新建列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建列表ToolStripMenuItem.Click
         Dim dd As String
         ' Playlists live in the "JBXXHLB" folder under the first entry of Form1.ListBox1. That
         ' list must hold an item, or this line throws.
@@ -115,7 +115,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub 删除列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 删除列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除列表ToolStripMenuItem.Click
         Dim dd As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         ggh = CheckedListBox1.SelectedItem & "2.txt"
         Dim fi As New FileInfo(dd & ggh)
@@ -181,10 +181,10 @@ Partial Public Class Form3
                 For i = 0 To CheckedListBox3.Items.Count - 1
                     Dim fl As New FileInfo(CheckedListBox3.Items(i))
                     If fl.Exists = False Then
-                        CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-                        CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
                         Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
                         Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
+                        CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
+                        CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
                         Form1.ToolStripComboBox1.Items.Remove(Form1.ToolStripComboBox1.Items(i))
                         ComboBox1.Items.Remove(ComboBox1.Items(i))
                         Exit For
@@ -218,7 +218,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub 重命名ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 重命名ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重命名ToolStripMenuItem.Click
         Dim dd As String
         dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         Dim I, T As Integer
@@ -258,7 +258,7 @@ Partial Public Class Form3
         Form1.CheckedListBox1.SelectedIndex = T
     End Sub
 
-    Private Sub 重命名ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 重命名ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重命名ToolStripMenuItem1.Click
         Dim dd As String
         dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         Dim I, T As Integer
@@ -325,7 +325,7 @@ Partial Public Class Form3
         ComboBox1.SelectedIndex = p
     End Sub
 
-    Private Sub 从列表删除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 从列表删除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 从列表删除ToolStripMenuItem.Click
         Dim p As Integer = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         ' Only the lists change. The song file stays on disk.
         CheckedListBox3.Items.Remove(CheckedListBox3.Items(p))

@@ -18,7 +18,7 @@ Partial Public Class Form3
     Dim sfile() As String
 
 
-    Private Sub 删除文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 删除文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem.Click
         Dim si As Integer
         ' SelectedItems(0) throws when no row is selected. The row index doubles as the index into
         ' both checked lists because ListView1 is rebuilt from them in the same order.
@@ -65,7 +65,7 @@ Partial Public Class Form3
         ComboBox1.EndUpdate()
     End Sub
 
-    Private Sub 转存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 转存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 转存ToolStripMenuItem.Click
         Dim sfileg As String
         Dim si As Integer
         si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
@@ -88,7 +88,7 @@ Partial Public Class Form3
     End Sub
 
 
-    Private Sub 添加ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 添加ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加ToolStripMenuItem.Click
         With OpenFileDialog1
             .Multiselect = True
             .CheckFileExists = True
@@ -114,7 +114,8 @@ Partial Public Class Form3
 
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.BeginUpdate()
-
+        ComboBox1.Items.Clear()
+        Form1.ToolStripComboBox1.Items.Clear()
         ListView1.Items.Clear()
         For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
             Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
@@ -123,13 +124,15 @@ Partial Public Class Form3
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
             ListView1.Items(i).SubItems.Add(myfilg & "M")
+            ComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
+            Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
         Next
 
         Form1.ToolStripComboBox1.EndUpdate()
         ComboBox1.EndUpdate()
     End Sub
 
-    Private Sub 播放所选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 播放所选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 播放所选ToolStripMenuItem.Click
         ' Only the first checked row is started. Its index is stored in Form1.Label3 for the
         ' playlist handlers.
         For j As Integer = 0 To ListView1.Items.Count - 1
@@ -161,7 +164,7 @@ Partial Public Class Form3
         Form1.Timer2.Enabled = True
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Dim si As Integer
         ' si stays 0 when nothing is checked.
         For i As Integer = 0 To CheckedListBox1.Items.Count - 1
@@ -272,7 +275,7 @@ Partial Public Class Form3
         End Try
     End Sub
 
-    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 全选ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全选ToolStripMenuItem.Click
         ' ListView1 is assumed to have one row per CheckedListBox2 item. Both are checked together
         ' so the playlist handlers see the same set.
         If CheckedListBox2.Items.Count > 0 Then
@@ -284,7 +287,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub 全取消ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 全取消ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全取消ToolStripMenuItem.Click
         If CheckedListBox2.Items.Count > 0 Then
             For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                 CheckedListBox2.SetItemChecked(i, False)
@@ -293,7 +296,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem2.Click
 
         ' Each playlist is a pair of files under the folder in Form1.ListBox1's first item.
         ' "<name>2.txt" gets track names and "<name>3.txt" gets full paths, one per line, so line
@@ -373,7 +376,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem3.Click
         ' Same as ToolStripMenuItem2_Click, but for the playlist named on ToolStripMenuItem3.
         ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "2.txt"
         Dim pr As Integer = Form1.Label3.Text

@@ -9,7 +9,7 @@ Partial Public Class Form3
     Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Timer5 As System.Windows.Forms.Timer
 
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         ' The target folder comes from the first item of Form1.ListBox1, so that list must hold at
         ' least one item.
         Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
@@ -81,7 +81,7 @@ Partial Public Class Form3
 
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
         Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         ggh = listDir & ToolStripMenuItem6.Text & "2.txt"
         Dim k As Integer = Form1.Label3.Text
@@ -140,7 +140,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         ggh = listDir & ToolStripMenuItem4.Text & "2.txt"
         Dim k As Integer = Form1.Label3.Text
@@ -199,7 +199,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
         ' Timer3 is switched off first so that its tick cannot re-check the first five items over
         ' the page chosen here.
         Timer3.Enabled = False
@@ -244,7 +244,7 @@ Partial Public Class Form3
         ToolStripMenuItem7.Visible = True
     End Sub
 
-    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         ' t is the last 1-based number of the previous page. "6至10" gives t=10, which checks
         ' indices 5 to 9 and unchecks everything from 10 on.
         Dim t As Integer = CInt(ToolStripMenuItem7.Text.Substring(ToolStripMenuItem7.Text.LastIndexOf("至") + 1))
@@ -272,7 +272,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         Dim y As Integer
         ' This sets up the first page: indices 0 to 4 are checked and the next entry reads "6至N",
         ' with N capped at 10. With five items or fewer, all are checked and the timer is left
@@ -298,12 +298,34 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Started by each change of track while the window is open: the playing row (Form1.Label3)
+    ''' turns light blue and the others light green, ComboBox1 and CheckedListBox2 move to it and
+    ''' Label2 shows "n/N"; then the timer stops. ComboBox1 moves with its handler off, so the
+    ''' track is not started again.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Timer1.Enabled = False
+        RemoveHandler ComboBox1.SelectedIndexChanged, AddressOf ComboBox1_SelectedIndexChanged
+        Try
+            Dim k As Integer = Form1.Label3.Text
+            For y = 0 To ListView1.Items.Count - 1
+                ListView1.Items(y).BackColor = If(y = k, Color.LightBlue, Color.LightGreen)
+            Next
+            Label2.Text = k + 1 & "/" & Form1.CheckedListBox2.Items.Count
+            CheckedListBox2.SelectedIndex = k
+            ComboBox1.SelectedIndex = k
+        Catch ex As Exception
+        End Try
+        AddHandler ComboBox1.SelectedIndexChanged, AddressOf ComboBox1_SelectedIndexChanged
+    End Sub
+
+    Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 复制ToolStripMenuItem.Click
         ' A row must be selected, because SelectedItems(0) is read without a check.
         Clipboard.SetText(ListView1.SelectedItems(0).SubItems(1).Text)
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Any exception in this block is swallowed. Timer1 is enabled whether or not playback
         ' started.
         Try
@@ -343,7 +365,7 @@ Partial Public Class Form3
 
     End Sub
 
-    Private Sub 删除ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 删除ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除ToolStripMenuItem1.Click
         ' Removing a row shifts later indices and the For bound is fixed when the loop starts. So
         ' each pass removes one checked row, exits, and rescans from 0. If nothing is checked, one
         ' pass runs and removes nothing.

@@ -6,7 +6,7 @@ Partial Public Class Form3
     Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 
-    Private Sub ToolStripSplitButton2_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripSplitButton2_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton2.ButtonClick
         '清空列表
         Do
             For i = 0 To ListView1.Items.Count - 1
@@ -56,7 +56,7 @@ Partial Public Class Form3
     ''' Deletes the selected playlist's two files, "&lt;name&gt;2.txt" with display names and
     ''' "&lt;name&gt;3.txt" with full paths, then loads the first remaining playlist.
     ''' </summary>
-    Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel2.Click
         Dim path As String
         path = Form1.ListBox1.Items(0) & "\JBXXHLB\" '定义路径  
         ggh = CheckedListBox1.SelectedItem & "2.txt"
@@ -158,7 +158,7 @@ Partial Public Class Form3
                 ListView1.Items(i).SubItems.Add(sizevalue & "M")
             Next
 
-            ListView1.Items(0).Selected = True
+            If ListView1.Items.Count > 0 Then ListView1.Items(0).Selected = True
 
             CheckedListBox1.SelectedIndex = 0
 
@@ -190,7 +190,7 @@ Partial Public Class Form3
         Return fi
     End Function
 
-    Private Sub 删除文件ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 删除文件ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem1.Click
         Dim index2 As Integer
         ' Only the first selected row counts. Its index matches CheckedListBox3 because the rows
         ' are built in list order.
@@ -226,7 +226,7 @@ Partial Public Class Form3
         ComboBox1.EndUpdate()
     End Sub
 
-    Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListView1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         Dim index1 As Integer
         ' The row index doubles as the index into Form1's track lists and combo box.
         index1 = ListView1.Items.IndexOf(ListView1.SelectedItems(0))

@@ -156,7 +156,7 @@ Partial Public Class Form3
 
     End Sub
 
-    Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs)
+    Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListView1.ItemChecked
         Dim i As Integer
         Try
             ' Row i of the view stands for item i of CheckedListBox2, so check marks are copied by

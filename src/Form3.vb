@@ -28,7 +28,7 @@ Partial Public Class Form3
     ''' Any exception in the copy-back, including no selected entry, is swallowed, so the main
     ''' window's show/hide controls below are always reset.
     ''' </summary>
-    Private Sub Form3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         '播放列表与播放框列表同步
         Try
             For i As Integer = 0 To CheckedListBox2.Items.Count - 1
@@ -51,7 +51,7 @@ Partial Public Class Form3
         Form1.关闭列表ToolStripMenuItem1.Visible = False
     End Sub
 
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Label2.TextAlign = ContentAlignment.MiddleRight
         Label2.TextAlign = ContentAlignment.MiddleLeft
         ' An empty URL means no track is loaded, so the position shows 0.

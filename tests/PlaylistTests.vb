@@ -1,0 +1,330 @@
+''' <summary>Jobs 17–23: the playlist window (Form3).</summary>
+Public Class PlaylistTests
+    ''' <summary>
+    ''' Starts the program on saved lists (the first holds the given one-second tracks in Base\m,
+    ''' the others are empty) and opens the playlist window with Form1's ToolStripButton19. j.txt
+    ''' exists as on any later run (the one a first run's Form1_Load creates stays open).
+    ''' </summary>
+    Private Function Open(ByVal folder As String, ByVal lists() As String, ParamArray names() As String) As Form3
+        Dim dir = Path.Combine(folder, "JBXXHLB")
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(folder, "C:", "WINDOWS", "随我.txt"), folder)
+        File.WriteAllLines(Path.Combine(dir, "l10.txt"), lists)
+        File.WriteAllText(Path.Combine(dir, "j.txt"), "")
+        For Each l In lists
+            File.WriteAllLines(Path.Combine(dir, l & "2.txt"), If(l = lists(0), names, {}))
+            File.WriteAllLines(Path.Combine(dir, l & "3.txt"), If(l = lists(0), names.Select(Function(n) Track(folder, n)), {}))
+            File.WriteAllText(Path.Combine(dir, l & "4.txt"), "0")
+        Next
+        Return Show(folder)
+    End Function
+
+    ''' <summary>
+    ''' Starts the program, opens the playlist window and points its file dialogs at the base
+    ''' folder: Mono's file dialogs start in the folder they last showed, and when that is gone
+    ''' they fall back to ~/Desktop and stop on a message box when that is missing too.
+    ''' </summary>
+    Private Function Show(ByVal folder As String) As Form3
+        TestApp.Start().ToolStripButton19.PerformClick()
+        TestApp.Pump(50)
+        My.Forms.Form3.OpenFileDialog1.InitialDirectory = folder
+        My.Forms.Form3.SaveFileDialog1.InitialDirectory = folder
+        Return My.Forms.Form3
+    End Function
+
+    Private Function Track(ByVal folder As String, ByVal name As String) As String
+        Return TestApp.Wav(Path.Combine(folder, "m", name), 1)
+    End Function
+
+    Private Function Items(ByVal box As ListBox) As String()
+        Return box.Items.Cast(Of String)().ToArray()
+    End Function
+
+    Private Function Lines(ByVal folder As String, ByVal name As String) As String()
+        Return File.ReadAllLines(Path.Combine(folder, "JBXXHLB", name))
+    End Function
+
+    ''' <summary>
+    ''' Answers the next file or folder dialog. Mono's file dialogs put the file type box before
+    ''' the file name box, so TestApp.Answer would type into the wrong one: this types into the
+    ''' editable box and presses the accept button. A folder dialog keeps the folder that the
+    ''' test set on it as its SelectedPath.
+    ''' </summary>
+    Private Sub Pick(ByVal text As String)
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
+                If dialog Is Nothing Then Return
+                timer.Dispose()
+                For Each box In dialog.Controls.OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                    box.Text = text
+                Next
+                dialog.AcceptButton.PerformClick()
+            End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub ShowFollowAndCloseTheList()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav", "b.wav", "c.wav")
+                Dim main = My.Forms.Form1
+                Assert.True(f.Visible)
+                Assert.False(main.ToolStripButton19.Available)
+                Assert.Equal({"2", "b.wav", "0.01M"}, f.ListView1.Items(1).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
+                Assert.Equal("0/3", f.Label2.Text)
+                Dim starts = 0
+                AddHandler main.AxWindowsMediaPlayer1.PlayStateChange, Sub(o, e) If e.newState = 3 Then starts += 1
+                main.ToolStripComboBox1.SelectedIndex = 0
+                TestApp.Pump(300)
+                main.ToolStripComboBox1.SelectedIndex = 1
+                TestApp.Pump(300)
+                Assert.Equal(2, starts)
+                Assert.EndsWith("b.wav", main.AxWindowsMediaPlayer1.URL)
+                Assert.Equal("2/3", f.Label2.Text)
+                Assert.Equal(1, f.ComboBox1.SelectedIndex)
+                Assert.Equal(1, f.CheckedListBox2.SelectedIndex)
+                Assert.Equal({Color.LightGreen, Color.LightBlue, Color.LightGreen}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.BackColor))
+                Assert.False(f.Timer1.Enabled)
+                ' Closing copies the window's checks and selection back to the main window.
+                f.ListView1.Items(2).Checked = True
+                f.ListView1.Items(0).Selected = True
+                main.ToolStripButton24.PerformClick()
+                Assert.False(f.Visible)
+                Assert.Equal({"c.wav"}, main.CheckedListBox2.CheckedItems.Cast(Of String)())
+                Assert.Equal(0, main.CheckedListBox2.SelectedIndex)
+                Assert.True(main.ToolStripButton19.Available)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddFilesAndAFolder()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Show(folder)
+                Pick("""" & Track(folder, "a.wav") & """ """ & Track(folder, "b.wav") & """")
+                f.ToolStripSplitButton3.PerformButtonClick()
+                Pick(Track(folder, "c.wav"))
+                f.文件ToolStripMenuItem1.PerformClick()
+                For Each n In {"e.mp3", "f.wma", "g.WAV", "h.txt"}
+                    TestApp.Wav(Path.Combine(folder, "n", n), 1)
+                Next
+                f.FolderBrowserDialog1.SelectedPath = Path.Combine(folder, "n")
+                Pick("")
+                f.文件ToolStripMenuItem.PerformClick()
+                Pick(Track(folder, "d.wav"))
+                f.添加ToolStripMenuItem.PerformClick()
+                Dim names = {"a.wav", "b.wav", "c.wav", "e.mp3", "f.wma", "d.wav"}
+                Assert.Equal(names, Items(f.CheckedListBox2))
+                Assert.Equal(names, Items(My.Forms.Form1.CheckedListBox2))
+                Assert.Equal(names, f.ComboBox1.Items.Cast(Of String)())
+                Assert.Equal(names, My.Forms.Form1.ToolStripComboBox1.Items.Cast(Of String)())
+                Assert.Equal(names, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text))
+                Assert.True(File.Exists(My.Forms.Form1.CheckedListBox3.Items(4)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlayFromTheList()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav", "b.wav", "c.wav")
+                Dim main = My.Forms.Form1
+                f.ListView1.Items(1).Selected = True
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ListView1, {EventArgs.Empty})
+                Assert.EndsWith("b.wav", main.AxWindowsMediaPlayer1.URL)
+                Assert.Equal("1", main.Label3.Text)
+                f.ComboBox1.SelectedIndex = 2
+                Assert.EndsWith("c.wav", main.AxWindowsMediaPlayer1.URL)
+                Assert.Equal(Color.LightBlue, f.ListView1.Items(2).BackColor)
+                f.ListView1.Items(0).Checked = True
+                f.ListView1.Items(2).Checked = True
+                f.播放所选ToolStripMenuItem.PerformClick()
+                Assert.EndsWith("a.wav", main.AxWindowsMediaPlayer1.URL)
+                Assert.True(main.Timer9.Enabled)
+                Assert.Equal({"a.wav", "c.wav"}, main.CheckedListBox2.CheckedItems.Cast(Of String)())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAndManageTracks()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav", "b.wav", "c.wav", "d.wav", "e.wav")
+                f.ListView1.Items(0).Selected = True
+                f.ToolStripSplitButton4.PerformButtonClick()
+                Assert.Equal({"b.wav", "c.wav", "d.wav", "e.wav"}, Items(f.CheckedListBox2))
+                f.ListView1.Items(0).Selected = True
+                f.删除文件ToolStripMenuItem.PerformClick()
+                Assert.False(File.Exists(Path.Combine(folder, "m", "b.wav")))
+                f.ListView1.Items(0).Selected = True
+                Pick(Path.Combine(folder, "copy.wav"))
+                f.转存ToolStripMenuItem.PerformClick()
+                Assert.True(File.Exists(Path.Combine(folder, "copy.wav")))
+                f.ListView1.Items(1).Selected = True
+                f.复制ToolStripMenuItem.PerformClick()
+                Assert.Equal("d.wav", Clipboard.GetText())
+                f.ListView1.Items(1).Selected = True
+                TestApp.Answer("x.mp3")
+                f.重命名ToolStripMenuItem1.PerformClick()
+                Assert.Equal({"c.wav", "x.mp3", "e.wav"}, Items(My.Forms.Form1.CheckedListBox2))
+                Assert.Equal(Path.Combine(folder, "m") & "\x.wav", f.CheckedListBox3.Items(1))
+                Assert.True(File.Exists(Path.Combine(folder, "m", "x.wav")))
+                Assert.False(File.Exists(Path.Combine(folder, "m", "d.wav")))
+                f.ToolStripButton2.PerformClick()
+                Assert.Empty(f.ListView1.Items)
+                Assert.Empty(My.Forms.Form1.CheckedListBox3.Items)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemovingCheckedRowsKeepsNamesAndPathsPaired()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav", "b.wav", "c.wav", "d.wav", "e.wav")
+                Dim main = My.Forms.Form1
+                f.ListView1.Items(1).Checked = True
+                f.ListView1.Items(3).Checked = True
+                f.删除ToolStripMenuItem1.PerformClick()
+                f.ListView1.Items(0).Checked = True
+                f.ToolStripSplitButton2.PerformButtonClick()
+                For Each box In {f.CheckedListBox2, main.CheckedListBox2}
+                    Assert.Equal({"c.wav", "e.wav"}, Items(box))
+                Next
+                For Each box In {f.CheckedListBox3, main.CheckedListBox3}
+                    Assert.Equal({Track(folder, "c.wav"), Track(folder, "e.wav")}, Items(box))
+                Next
+                Assert.Equal({"1", "2"}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CheckAndUncheckAll()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav", "b.wav")
+                f.全选ToolStripMenuItem.PerformClick()
+                Assert.Equal(2, f.ListView1.CheckedItems.Count)
+                Assert.Equal(2, f.CheckedListBox2.CheckedItems.Count)
+                f.全取消ToolStripMenuItem.PerformClick()
+                Assert.Equal(0, f.ListView1.CheckedItems.Count)
+                Assert.Equal(0, f.CheckedListBox2.CheckedItems.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewListSavesTheListLeftAndStartsEmpty()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"默认"}, "a.wav")
+                Dim main = My.Forms.Form1
+                Pick(Track(folder, "b.wav"))
+                f.ToolStripSplitButton3.PerformButtonClick()
+                TestApp.Answer("我的最爱")
+                f.ToolStripButton1.PerformClick()
+                Assert.Equal({"a.wav", "b.wav"}, Lines(folder, "默认2.txt"))
+                Assert.Equal({Track(folder, "a.wav"), Track(folder, "b.wav")}, Lines(folder, "默认3.txt"))
+                Assert.Empty(f.ListView1.Items)
+                Assert.Empty(main.CheckedListBox2.Items)
+                Assert.Equal("我的最爱", main.CheckedListBox1.SelectedItem)
+                Assert.Equal({"默认", "我的最爱"}, Items(f.CheckedListBox1))
+                Pick(Track(folder, "c.wav"))
+                f.ToolStripSplitButton3.PerformButtonClick()
+                f.ListView1.Items(0).Selected = True
+                TestApp.Answer("二")
+                f.新建列表ToolStripMenuItem.PerformClick()
+                Assert.Equal({"c.wav"}, Lines(folder, "我的最爱2.txt"))
+                Assert.Equal({"默认", "我的最爱", "二"}, Items(main.CheckedListBox1))
+                Assert.Equal("2", Lines(folder, "j.txt")(0))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAListReloadsTheFirstAndDropsAMissingFile()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"L0", "L1", "L2"}, "a.wav")
+                Dim main = My.Forms.Form1
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L12.txt"), {"gone.wav"})
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L13.txt"), {folder & "/gone.wav"})
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L22.txt"), {"gone.wav", "c.wav"})
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L23.txt"), {folder & "/gone.wav", Track(folder, "c.wav")})
+                f.ToolStripStatusLabel2.PerformClick()
+                Assert.False(File.Exists(Path.Combine(folder, "JBXXHLB", "L02.txt")))
+                Assert.Equal({"L1", "L2"}, Items(main.CheckedListBox1))
+                Assert.Empty(main.CheckedListBox2.Items)
+                Assert.Empty(f.CheckedListBox3.Items)
+                Assert.Equal("L1", main.CheckedListBox1.SelectedItem)
+                f.删除列表ToolStripMenuItem.PerformClick()
+                Assert.Equal({"L2"}, Items(f.CheckedListBox1))
+                Assert.Equal({"c.wav"}, Items(main.CheckedListBox2))
+                Assert.Equal({Track(folder, "c.wav")}, Items(main.CheckedListBox3))
+                Assert.Equal("c.wav", f.ListView1.Items(0).SubItems(1).Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RenamingAListKeepsTheOrder()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"L0", "L1", "L2", "L3"}, "a.wav")
+                TestApp.Answer("X")
+                f.重命名ToolStripMenuItem.PerformClick()
+                Assert.Equal({"X", "L1", "L2", "L3"}, Items(f.CheckedListBox1))
+                Assert.Equal({"X", "L1", "L2", "L3"}, Items(My.Forms.Form1.CheckedListBox1))
+                Assert.Equal(0, My.Forms.Form1.CheckedListBox1.SelectedIndex)
+                Assert.Equal({"a.wav"}, Lines(folder, "X2.txt"))
+                Assert.False(File.Exists(Path.Combine(folder, "JBXXHLB", "L04.txt")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddToAnotherList()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"L0", "L1", "L2"}, "a.wav", "b.wav", "c.wav")
+                TestApp.Pump(500)
+                Assert.Equal({"L0", "L1", "L2"}, {f.ToolStripMenuItem2.Text, f.ToolStripMenuItem3.Text, f.ToolStripMenuItem4.Text})
+                Assert.False(f.ToolStripMenuItem2.Enabled)
+                f.ComboBox1.SelectedIndex = 1
+                f.ToolStripMenuItem3.PerformClick()
+                Assert.Equal({"b.wav"}, Lines(folder, "L12.txt"))
+                Assert.Equal({Track(folder, "b.wav")}, Lines(folder, "L13.txt"))
+                f.ListView1.Items(0).Checked = True
+                f.ListView1.Items(2).Checked = True
+                f.ToolStripMenuItem3.PerformClick()
+                Assert.Equal({"b.wav", "a.wav", "c.wav"}, Lines(folder, "L12.txt"))
+                Assert.Equal({Track(folder, "b.wav"), Track(folder, "a.wav"), Track(folder, "c.wav")}, Lines(folder, "L13.txt"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FiveListsAPage()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, Enumerable.Range(0, 12).Select(Function(i) "L" & i).ToArray())
+                Dim page = Function() {f.ToolStripMenuItem2, f.ToolStripMenuItem3, f.ToolStripMenuItem4, f.ToolStripMenuItem5, f.ToolStripMenuItem6}.Where(Function(m) m.Available).Select(Function(m) m.Text)
+                TestApp.Pump(500)
+                Assert.Equal({"L0", "L1", "L2", "L3", "L4"}, page())
+                Assert.Equal("6至10", f.ToolStripMenuItem12.Text)
+                Assert.False(f.ToolStripMenuItem7.Available)
+                f.ToolStripMenuItem12.PerformClick()
+                TestApp.Pump(500)
+                Assert.Equal({"L5", "L6", "L7", "L8", "L9"}, page())
+                Assert.Equal({"1至5", "11至12"}, {f.ToolStripMenuItem7.Text, f.ToolStripMenuItem12.Text})
+                f.ToolStripMenuItem12.PerformClick()
+                TestApp.Pump(500)
+                Assert.Equal({"L10", "L11"}, page())
+                Assert.False(f.ToolStripMenuItem12.Available)
+                f.ToolStripMenuItem7.PerformClick()
+                TestApp.Pump(500)
+                Assert.Equal({"L5", "L6", "L7", "L8", "L9"}, page())
+                f.ToolStripMenuItem7.PerformClick()
+                TestApp.Pump(500)
+                Assert.Equal({"L0", "L1", "L2", "L3", "L4"}, page())
+                Assert.False(f.ToolStripMenuItem7.Available)
+            End Sub)
+    End Sub
+End Class
