@@ -186,9 +186,8 @@ Partial Public Class Form1
         Else
             AxWindowsMediaPlayer1.URL = CheckedListBox3.Items.Item(0)
             CheckedListBox2.SelectedIndex = 0
-            ' The restart at entry 0 also moves the selection in Form3.CheckedListBox2, whether or
-            ' not Form3 is visible.
-            Form3.CheckedListBox2.SelectedIndex = 0
+            ' The restart at entry 0 also moves the selection in the open playlist window.
+            If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
             Label3.Text = 0
 
         End If
@@ -565,7 +564,7 @@ Partial Public Class Form1
         Else
             AxWindowsMediaPlayer1.URL = CheckedListBox3.Items.Item(0)
             CheckedListBox2.SelectedIndex = 0
-            Form3.CheckedListBox2.SelectedIndex = 0
+            If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
             Label3.Text = 0
 
 

@@ -372,7 +372,7 @@ Partial Public Class Form1
         Else
             AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
             CheckedListBox2.SelectedIndex = 0
-            Form3.CheckedListBox2.SelectedIndex = 0
+            If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
             Label3.Text = 0
 
         End If
