@@ -2,15 +2,13 @@
 Public Class PlaylistTests
     ''' <summary>
     ''' Starts the program on saved lists (the first holds the given one-second tracks in Base\m,
-    ''' the others are empty) and opens the playlist window with Form1's ToolStripButton19. j.txt
-    ''' exists as on any later run (the one a first run's Form1_Load creates stays open).
+    ''' the others are empty) and opens the playlist window with Form1's ToolStripButton19.
     ''' </summary>
     Private Function Open(ByVal folder As String, ByVal lists() As String, ParamArray names() As String) As Form3
         Dim dir = Path.Combine(folder, "JBXXHLB")
         Directory.CreateDirectory(dir)
         File.WriteAllText(Path.Combine(folder, "C:", "WINDOWS", "随我.txt"), folder)
         File.WriteAllLines(Path.Combine(dir, "l10.txt"), lists)
-        File.WriteAllText(Path.Combine(dir, "j.txt"), "")
         For Each l In lists
             File.WriteAllLines(Path.Combine(dir, l & "2.txt"), If(l = lists(0), names, {}))
             File.WriteAllLines(Path.Combine(dir, l & "3.txt"), If(l = lists(0), names.Select(Function(n) Track(folder, n)), {}))
@@ -19,16 +17,9 @@ Public Class PlaylistTests
         Return Show(folder)
     End Function
 
-    ''' <summary>
-    ''' Starts the program, opens the playlist window and points its file dialogs at the base
-    ''' folder: Mono's file dialogs start in the folder they last showed, and when that is gone
-    ''' they fall back to ~/Desktop and stop on a message box when that is missing too.
-    ''' </summary>
     Private Function Show(ByVal folder As String) As Form3
         TestApp.Start().ToolStripButton19.PerformClick()
         TestApp.Pump(50)
-        My.Forms.Form3.OpenFileDialog1.InitialDirectory = folder
-        My.Forms.Form3.SaveFileDialog1.InitialDirectory = folder
         Return My.Forms.Form3
     End Function
 
@@ -43,27 +34,6 @@ Public Class PlaylistTests
     Private Function Lines(ByVal folder As String, ByVal name As String) As String()
         Return File.ReadAllLines(Path.Combine(folder, "JBXXHLB", name))
     End Function
-
-    ''' <summary>
-    ''' Answers the next file or folder dialog. Mono's file dialogs put the file type box before
-    ''' the file name box, so TestApp.Answer would type into the wrong one: this types into the
-    ''' editable box and presses the accept button. A folder dialog keeps the folder that the
-    ''' test set on it as its SelectedPath.
-    ''' </summary>
-    Private Sub Pick(ByVal text As String)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                If dialog Is Nothing Then Return
-                timer.Dispose()
-                For Each box In dialog.Controls.OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                    box.Text = text
-                Next
-                dialog.AcceptButton.PerformClick()
-            End Sub
-        timer.Start()
-    End Sub
 
     <Fact>
     Public Sub ShowFollowAndCloseTheList()
@@ -104,17 +74,17 @@ Public Class PlaylistTests
         TestApp.Run(
             Sub(folder)
                 Dim f = Show(folder)
-                Pick("""" & Track(folder, "a.wav") & """ """ & Track(folder, "b.wav") & """")
+                TestApp.Answer("""" & Track(folder, "a.wav") & """ """ & Track(folder, "b.wav") & """")
                 f.ToolStripSplitButton3.PerformButtonClick()
-                Pick(Track(folder, "c.wav"))
+                TestApp.Answer(Track(folder, "c.wav"))
                 f.文件ToolStripMenuItem1.PerformClick()
                 For Each n In {"e.mp3", "f.wma", "g.WAV", "h.txt"}
                     TestApp.Wav(Path.Combine(folder, "n", n), 1)
                 Next
                 f.FolderBrowserDialog1.SelectedPath = Path.Combine(folder, "n")
-                Pick("")
+                TestApp.Answer("")
                 f.文件ToolStripMenuItem.PerformClick()
-                Pick(Track(folder, "d.wav"))
+                TestApp.Answer(Track(folder, "d.wav"))
                 f.添加ToolStripMenuItem.PerformClick()
                 Dim names = {"a.wav", "b.wav", "c.wav", "e.mp3", "f.wma", "d.wav"}
                 Assert.Equal(names, Items(f.CheckedListBox2))
@@ -160,7 +130,7 @@ Public Class PlaylistTests
                 f.删除文件ToolStripMenuItem.PerformClick()
                 Assert.False(File.Exists(Path.Combine(folder, "m", "b.wav")))
                 f.ListView1.Items(0).Selected = True
-                Pick(Path.Combine(folder, "copy.wav"))
+                TestApp.Answer(Path.Combine(folder, "copy.wav"))
                 f.转存ToolStripMenuItem.PerformClick()
                 Assert.True(File.Exists(Path.Combine(folder, "copy.wav")))
                 f.ListView1.Items(1).Selected = True
@@ -220,7 +190,7 @@ Public Class PlaylistTests
             Sub(folder)
                 Dim f = Open(folder, {"默认"}, "a.wav")
                 Dim main = My.Forms.Form1
-                Pick(Track(folder, "b.wav"))
+                TestApp.Answer(Track(folder, "b.wav"))
                 f.ToolStripSplitButton3.PerformButtonClick()
                 TestApp.Answer("我的最爱")
                 f.ToolStripButton1.PerformClick()
@@ -230,7 +200,7 @@ Public Class PlaylistTests
                 Assert.Empty(main.CheckedListBox2.Items)
                 Assert.Equal("我的最爱", main.CheckedListBox1.SelectedItem)
                 Assert.Equal({"默认", "我的最爱"}, Items(f.CheckedListBox1))
-                Pick(Track(folder, "c.wav"))
+                TestApp.Answer(Track(folder, "c.wav"))
                 f.ToolStripSplitButton3.PerformButtonClick()
                 f.ListView1.Items(0).Selected = True
                 TestApp.Answer("二")

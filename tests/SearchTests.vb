@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Job 15: local song search (Form7).</summary>
 Public Class SearchTests
     ' Lets Timer3 run: pumps until it has stopped itself.
@@ -65,7 +63,7 @@ Public Class SearchTests
                 form.TextBox1.Text = "a"
                 form.Button2.PerformClick()
                 form.ListView1.Items(0).Selected = True
-                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form.ListView1, {EventArgs.Empty})
+                TestApp.Raise(form.ListView1, "OnDoubleClick")
                 TestApp.Pump(100)
                 Assert.Equal(a, main.AxWindowsMediaPlayer1.URL)
                 Assert.Equal(3, CInt(main.AxWindowsMediaPlayer1.playState))

@@ -91,7 +91,7 @@ Friend Module TestApp
                     Return
                 End If
                 Dim box = TextBoxIn(dialog)
-                box.Text = text
+                If box IsNot Nothing Then box.Text = text
                 dialog.AcceptButton.PerformClick()
             End Sub
         timer.Start()
