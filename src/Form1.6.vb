@@ -459,4 +459,32 @@ Partial Public Class Form1
         Timer11.Enabled = True
         Timer12.Enabled = True
     End Sub
+
+    ''' <summary>
+    ''' Opens the lyrics window in its making mode: ListView4 and its buttons, no following.
+    ''' </summary>
+    Private Sub 制作歌词ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 制作歌词ToolStripMenuItem.Click
+        Form5.Show()
+        Form5.Timer13.Enabled = False
+        Form5.Size = New System.Drawing.Size(320, 240)
+        Form5.BackColor = System.Drawing.Color.FromArgb(192, 255, 192)
+        Form5.ListView3.Visible = False
+        Form5.Label1.Visible = False
+        Form5.ToolStrip1.Visible = False
+        Form5.ListView4.Visible = True
+        Form5.Button1.Visible = True
+        Form5.Button2.Visible = True
+        Form5.Button3.Visible = True
+        Form5.Button5.Visible = True
+        Form5.Button6.Visible = True
+        Form5.Location = New Point(Me.Location.X + 307, Me.Location.Y)
+        RadioButton11.Checked = True
+        RadioButton10.Checked = False
+        ToolStripButton12.Visible = False
+        ToolStripButton23.Visible = True
+        显示歌词ToolStripMenuItem.Visible = False
+        关闭歌词ToolStripMenuItem.Visible = True
+        显示窗口歌词ToolStripMenuItem.Visible = False
+        关闭窗口歌词ToolStripMenuItem.Visible = True
+    End Sub
 End Class
