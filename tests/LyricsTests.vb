@@ -12,22 +12,6 @@ Public Class LyricsTests
         Return My.Forms.Form5
     End Function
 
-    ' Answers the file dialog: TestApp.Answer types into Mono's first combo box, the file type, and
-    ' Mono refuses while its start folder (the missing Desktop) does not exist.
-    Private Shared Sub Choose(ByVal box As OpenFileDialog, ByVal file As String)
-        box.InitialDirectory = Path.GetDirectoryName(file)
-        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                Dim dialog = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
-                If dialog Is Nothing Then Return
-                timer.Dispose()
-                dialog.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = file
-                dialog.AcceptButton.PerformClick()
-            End Sub
-        timer.Start()
-    End Sub
-
     Private Shared Function Texts(ByVal list As ListView, Optional ByVal column As Integer = 0) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(column).Text).ToArray()
     End Function
@@ -67,7 +51,7 @@ Public Class LyricsTests
                 Assert.Equal("没有找到歌词", lyrics.Label1.Text)
                 Assert.Empty(lyrics.ListView3.Items)
                 File.WriteAllLines(Path.Combine(folder, "LRC", "有词.lrc"), {"[00:01.00]一", "[00:02.00]二"})
-                Choose(main.OpenFileDialog1, TestApp.Wav(Path.Combine(folder, "有词.wav"), 30))
+                TestApp.Answer(TestApp.Wav(Path.Combine(folder, "有词.wav"), 30))
                 main.打开文件ToolStripMenuItem.PerformClick()
                 main.AxWindowsMediaPlayer1.Ctlcontrols.pause()
                 Assert.Equal("有词", Seek(main, 0.5).Label1.Text)
@@ -89,7 +73,7 @@ Public Class LyricsTests
                 Dim maker = My.Forms.Form5
                 Assert.True(maker.ListView4.Visible)
                 Assert.False(maker.ListView3.Visible)
-                Choose(maker.OpenFileDialog1, text)
+                TestApp.Answer(text)
                 maker.Button1.PerformClick()
                 Assert.Equal({"一", "二", "三"}, Texts(maker.ListView4, 1))
                 For Each at In {1.5, 2.25, 2.5}
@@ -120,7 +104,7 @@ Public Class LyricsTests
                 File.WriteAllLines(text, {"一", "二"})
                 main.制作歌词ToolStripMenuItem.PerformClick()
                 Dim maker = My.Forms.Form5
-                Choose(maker.OpenFileDialog1, text)
+                TestApp.Answer(text)
                 maker.Button1.PerformClick()
                 maker.Button2.PerformClick()
                 maker.Button3.PerformClick()
