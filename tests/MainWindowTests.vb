@@ -326,6 +326,10 @@ Public Class MainWindowTests
                 TestApp.Raise(main, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
                 TestApp.Raise(main, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, 20, 0))
                 Assert.Equal(New Point(390, 280), main.Location)
+                main.ToolStripButton3.PerformClick()
+                main.显示歌词ToolStripMenuItem.PerformClick()
+                main.Location = New Point(200, 200)
+                Assert.Equal(New Point(200, 227), My.Forms.Form5.Location)
             End Sub)
     End Sub
 
