@@ -618,8 +618,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs with Timer11 while the tray menu is open: the two 歌名 items show the previous and the next
-    ''' track, and a long name scrolls as Timer11 scrolls ToolStripComboBox1.
+    ''' Runs with Timer11 while the tray menu is open: the two 歌名 items show the previous and the
+    ''' next track, and a long name scrolls as Timer11 scrolls ToolStripComboBox1.
     ''' </summary>
     Private Sub Timer12_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer12.Tick
         歌名ToolStripMenuItem.Text = 滚动歌名(Label3.Text - 1, TrackBar6)
