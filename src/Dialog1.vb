@@ -26,9 +26,9 @@ Public Class Dialog1
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Close()
+        Form1.ShowInTaskbar = False
         Form1.Visible = False
         Form1.NotifyIcon1.Visible = True
-        Form1.ShowInTaskbar = False
         Form1.Opacity = 1
     End Sub
 

@@ -154,9 +154,9 @@ Partial Public Class Form1
 
   Private Sub 最小化ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 最小化ToolStripMenuItem.Click
     ' Opacity is reset so the window is not still faded when restored from the tray.
+    Me.ShowInTaskbar = False
     Me.Visible = False
     NotifyIcon1.Visible = True
-    Me.ShowInTaskbar = False
     Me.Opacity = 1
   End Sub
 
@@ -360,9 +360,8 @@ Partial Public Class Form1
       If AxWindowsMediaPlayer1.playState = 1 Then
         Label17.Text = "00:00"
         ' Timer2 switches itself off once playback stops, unless Timer3 or Timer9 is running.
-        ' Nothing in this file turns it back on.
         If Timer3.Enabled = False And Timer9.Enabled = False Then
-          Form5.Close()
+          关闭歌词ToolStripMenuItem_Click(sender, e)
           ToolStripButton18.Enabled = False
           ToolStripButton10.Enabled = False
           停止ToolStripMenuItem.Enabled = False

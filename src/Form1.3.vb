@@ -10,6 +10,10 @@ Partial Public Class Form1
         Form3.Size = New Size(306, 313)
         显示列表ToolStripMenuItem1.Visible = False
         关闭列表ToolStripMenuItem1.Visible = True
+        显示列表ToolStripMenuItem.Visible = False
+        关闭列表ToolStripMenuItem.Visible = True
+        ToolStripButton19.Visible = False
+        ToolStripButton24.Visible = True
         ' Docks the playlist window directly under the main window.
         Form3.Location = New Point(Me.Location.X, Me.Location.Y + Me.Height)
         Dim i As Integer
@@ -60,6 +64,7 @@ Partial Public Class Form1
             For i = 0 To CheckedListBox2.Items.Count - 1
                 If CheckedListBox2.GetItemCheckState(i) = CheckState.Checked Then
                     Form3.CheckedListBox2.SetItemChecked(i, True)
+                    Form3.ListView1.Items(i).Checked = True
                 Else
                 End If
             Next
@@ -379,6 +384,8 @@ Partial Public Class Form1
         AxWindowsMediaPlayer1.settings.mute = False
         ToolStripButton22.Visible = False
         ToolStripButton20.Visible = True
+        静音ToolStripMenuItem1.Visible = True
+        取消静音ToolStripMenuItem1.Visible = False
     End Sub
 #End Region
 #Region "计时器"
@@ -388,8 +395,9 @@ Partial Public Class Form1
         Timer9.Enabled = False
         Try
             ' A playState of 1 means stopped. The tick acts only once the current track has ended
-            ' or been stopped.
+            ' or been stopped. Timer2 may have switched itself off, so it is started again here.
             If AxWindowsMediaPlayer1.playState = 1 Then
+                Timer2.Enabled = True
                 If Me.RadioButton5.Checked = True Then
                     ' RadioButton1 is single-track repeat, RadioButton2 is list play and
                     ' RadioButton3 is list repeat, as set by the loop menu handlers.

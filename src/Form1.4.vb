@@ -225,6 +225,10 @@ Partial Public Class Form1
         Form3.Size = New System.Drawing.Size(306, 313)
         Me.显示列表ToolStripMenuItem1.Visible = False
         Me.关闭列表ToolStripMenuItem1.Visible = True
+        Me.显示列表ToolStripMenuItem.Visible = False
+        Me.关闭列表ToolStripMenuItem.Visible = True
+        Me.ToolStripButton19.Visible = False
+        Me.ToolStripButton24.Visible = True
         ' Docked directly below this window.
         Form3.Location = New Point(Me.Location.X, Me.Location.Y + Me.Height)
         Dim i As Integer
@@ -280,6 +284,7 @@ Partial Public Class Form1
             For i = 0 To Me.CheckedListBox2.Items.Count - 1
                 If CheckedListBox2.GetItemCheckState(i) = CheckState.Checked Then
                     Form3.CheckedListBox2.SetItemChecked(i, True)
+                    Form3.ListView1.Items(i).Checked = True
                 End If
             Next
         Catch ex As Exception
@@ -597,6 +602,7 @@ Partial Public Class Form1
         Else
             Me.AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
             Me.Timer2.Enabled = True
+            If ToolStrip2.Visible = False Then Timer5.Enabled = True
             Me.RadioButton5.Checked = False
             If Form5.Visible = True Then
                 Form5.Timer8.Enabled = True

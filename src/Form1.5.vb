@@ -111,6 +111,7 @@ Partial Public Class Form1
             ' playlist index is no longer followed.
             AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
             Timer2.Enabled = True
+            If ToolStrip2.Visible = False Then Timer5.Enabled = True
             If Form5.Visible Then Form5.Timer8.Enabled = True
             RadioButton5.Checked = False
         Else
@@ -368,9 +369,9 @@ Partial Public Class Form1
     ''' form visible again actually shows it.
     ''' </summary>
     Private Sub ToolStripButton21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton21.Click
+        ShowInTaskbar = False
         Me.Visible = False
         NotifyIcon1.Visible = True
-        ShowInTaskbar = False
         Me.Opacity = 1
     End Sub
 
@@ -618,17 +619,24 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Runs with Timer11 while the tray menu is open: the two 歌名 items show the previous and the
-    ''' next track, and a long name scrolls as Timer11 scrolls ToolStripComboBox1.
+    ''' Runs with Timer11 while the tray menu is open: the two 歌名 items show the track that each
+    ''' plays when clicked, and a long name scrolls as Timer11 scrolls ToolStripComboBox1.
     ''' </summary>
     Private Sub Timer12_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer12.Tick
-        歌名ToolStripMenuItem.Text = 滚动歌名(Label3.Text - 1, TrackBar6)
-        歌名ToolStripMenuItem1.Text = 滚动歌名(Label3.Text + 1, TrackBar7)
+        歌名ToolStripMenuItem.Text = 滚动歌名(-1, TrackBar6)
+        歌名ToolStripMenuItem1.Text = 滚动歌名(1, TrackBar7)
     End Sub
 
-    ' The name of track i, 6 characters of it when longer, moved on one character every 10 ticks
-    ' of the counter. With no track i the item keeps its word 歌名.
-    Private Function 滚动歌名(ByVal i As Integer, ByVal counter As TrackBar) As String
+    ' The name of the track one step from Label3 (with Timer9 on, the nearest ticked one that way,
+    ' as the 歌名 items walk), 6 characters of it when longer, moved on one character every 10
+    ' ticks of the counter. With no such track the item keeps its word 歌名.
+    Private Function 滚动歌名(ByVal 步 As Integer, ByVal counter As TrackBar) As String
+        Dim i As Integer = Label3.Text + 步
+        If Timer9.Enabled Then
+            For j As Integer = i To If(步 < 0, 0, CheckedListBox2.Items.Count - 1) Step 步
+                If CheckedListBox2.GetItemChecked(j) Then i = j : Exit For
+            Next
+        End If
         If i < 0 Or i >= CheckedListBox2.Items.Count Then Return "歌名"
         Dim name As String = CheckedListBox2.Items(i)
         If Len(name) <= 6 Then Return name

@@ -153,6 +153,7 @@ Partial Public Class Form1
             For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                 If CheckedListBox2.GetItemCheckState(i) = CheckState.Checked Then
                     Form3.CheckedListBox2.SetItemChecked(i, True)
+                    Form3.ListView1.Items(i).Checked = True
                 End If
             Next
         Catch ex As Exception
@@ -397,6 +398,7 @@ Partial Public Class Form1
             Label3.Text = ToolStripComboBox1.SelectedIndex
             RadioButton5.Checked = True
             Timer11.Enabled = True
+            Timer2.Enabled = True
             If Form3.Visible = True Then
                 Form3.Timer1.Enabled = True
                 Dim playingIndex As Integer = CInt(Label3.Text)

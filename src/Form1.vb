@@ -87,6 +87,7 @@ Partial Public Class Form1
         dir = ListBox1.Items(0) & "\JBXXHLB\"
         Form3.Close()
         Form5.Close()
+        NotifyIcon1.Visible = False
         Dim n As String
         Using sw = New IO.StreamWriter(dir & "l10.txt")
             For i As Integer = 0 To CheckedListBox1.Items.Count - 1

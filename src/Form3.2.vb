@@ -70,8 +70,7 @@ Partial Public Class Form3
             '创建一个文件
             Dim a As StreamWriter
             a = fi.CreateText
-            ' This needs a selected row in ListView1, or SelectedItems(0) throws.
-            a.WriteLine(ListView1.Items.IndexOf(ListView1.SelectedItems(0)))
+            a.WriteLine(Form1.Label3.Text)
             a.Close()
         ElseIf fi.Exists Then
             Using b As New StreamWriter(dd & ggh)

@@ -162,6 +162,7 @@ Partial Public Class Form3
         Form1.Timer9.Enabled = True
         Form1.Timer3.Enabled = False
         Form1.Timer2.Enabled = True
+        Timer1.Enabled = True
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
@@ -269,6 +270,12 @@ Partial Public Class Form3
                 ToolStripMenuItem4.Enabled = True
                 ToolStripMenuItem5.Enabled = True
                 ToolStripMenuItem2.Enabled = True
+            Else
+                ToolStripMenuItem2.Enabled = True
+                ToolStripMenuItem3.Enabled = True
+                ToolStripMenuItem4.Enabled = True
+                ToolStripMenuItem5.Enabled = True
+                ToolStripMenuItem6.Enabled = True
             End If
         Catch ex As Exception
 

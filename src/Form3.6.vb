@@ -93,9 +93,7 @@ Partial Public Class Form3
         fl = New FileInfo(y & ggh)
         If fl.Exists = False Then
             Dim sw As StreamWriter = fl.CreateText
-            ' A new position file stores the selected row's index, so a row must be selected. An
-            ' existing one gets Form1.Label3.Text instead.
-            sw.WriteLine(ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0)))
+            sw.WriteLine(Form1.Label3.Text)
             sw.Close()
         ElseIf fl.Exists Then
             Using sr As New StreamWriter(y & ggh)

@@ -38,6 +38,22 @@ Public Class LyricsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TheLyricsCloseWhenPlayEnds()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.Start()
+                TestApp.Answer(TestApp.Wav(Path.Combine(folder, "歌.wav"), 1))
+                main.打开文件ToolStripMenuItem.PerformClick()
+                main.显示窗口歌词ToolStripMenuItem.PerformClick()
+                Dim lyrics = My.Forms.Form5
+                TestApp.Pump(1600)
+                Assert.False(lyrics.Visible)
+                Assert.True(main.显示歌词ToolStripMenuItem.Available And main.显示窗口歌词ToolStripMenuItem.Available And main.ToolStripButton12.Available)
+                Assert.False(main.关闭歌词ToolStripMenuItem.Available Or main.关闭窗口歌词ToolStripMenuItem.Available Or main.ToolStripButton23.Available)
+            End Sub)
+    End Sub
+
     ' The desktop strip: a song without lyrics, the reload on a change of track (Form1's 打开文件),
     ' and the current line before the first tag, at a tag, just before and just after one.
     <Fact>

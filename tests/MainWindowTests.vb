@@ -29,6 +29,14 @@ Public Class MainWindowTests
         End Using
     End Function
 
+    ' Whether the window shows on the X display: under Mono, Visible can read False while it does.
+    Private Shared Function Mapped(ByVal window As Form) As Boolean
+        TestApp.Pump(100)
+        Using xwininfo = Process.Start(New ProcessStartInfo("xwininfo", "-id " & window.Handle.ToString()) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return xwininfo.StandardOutput.ReadToEnd().Contains("IsViewable")
+        End Using
+    End Function
+
     <Fact>
     Public Sub ASongNamedOnTheCommandLinePlays()
         Dim plain = TitleStripOfARun()
@@ -197,6 +205,12 @@ Public Class MainWindowTests
                 Assert.Equal("1", main.Label3.Text)
                 Assert.Equal(WMPLib.WMPPlayState.wmppsStopped, player.playState)
                 Assert.False(main.Timer3.Enabled)
+                Assert.False(main.Timer2.Enabled)
+                ' A mode picked after the list has stopped starts the next track and Timer2 again.
+                main.列表循环ToolStripMenuItem.PerformClick()
+                TestApp.Pump(300)
+                Assert.Equal("0", main.Label3.Text)
+                Assert.True(main.Timer2.Enabled)
                 main.列表播放ToolStripMenuItem.PerformClick()
                 endOf(0)
                 Assert.Equal("1", main.Label3.Text)
@@ -233,6 +247,10 @@ Public Class MainWindowTests
                 Assert.True(settings.mute)
                 main.ToolStripButton22.PerformClick()
                 Assert.False(settings.mute)
+                main.静音ToolStripMenuItem.PerformClick()
+                main.取消静音ToolStripMenuItem.PerformClick()
+                Assert.False(settings.mute)
+                Assert.True(main.静音ToolStripMenuItem1.Available And Not main.取消静音ToolStripMenuItem1.Available)
                 main.ToolStripButton3.PerformClick()
                 main.ToolStripDropDownButton1.PerformClick()
                 Dim popup = My.Forms.Form4
@@ -295,6 +313,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ASongOpenedFromTheMiniStripIsNamed()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.Start()
+                main.ToolStripButton3.PerformClick()
+                For Each open In {main.ToolStripButton7, main.ToolStripButton4}
+                    TestApp.Answer(TestApp.Wav(Path.Combine(folder, open.Name.Substring(15) & ".wav"), 5))
+                    open.PerformClick()
+                    Assert.True(main.Timer5.Enabled)
+                    TestApp.Tick(main.Timer5)
+                    Assert.Equal(open.Name.Substring(15), main.ToolStripLabel2.Text)
+                    main.Timer5.Enabled = False
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MiniModeTopOpacityTrayAndDrag()
         TestApp.Run(
             Sub(folder)
@@ -315,12 +350,14 @@ Public Class MainWindowTests
                 Assert.False(main.TopMost)
                 Assert.True(main.ToolStripButton1.Available)
                 main.ToolStripMenuItem4.PerformClick()
-                main.ToolStripButton21.PerformClick()
-                Assert.False(main.Visible)
-                Assert.True(main.NotifyIcon1.Visible)
-                main.打开ToolStripMenuItem.PerformClick()
-                Assert.True(main.Visible)
-                Assert.False(main.NotifyIcon1.Visible)
+                For Each hide In {main.ToolStripButton21, main.最小化ToolStripMenuItem}
+                    hide.PerformClick()
+                    Assert.False(main.Visible Or Mapped(main))
+                    Assert.True(main.NotifyIcon1.Visible)
+                    main.打开ToolStripMenuItem.PerformClick()
+                    Assert.True(main.Visible And Mapped(main))
+                    Assert.False(main.NotifyIcon1.Visible)
+                Next
                 Cursor.Position = New Point(400, 300)
                 TestApp.Pump(100)
                 TestApp.Raise(main, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 20, 0))
@@ -343,7 +380,7 @@ Public Class MainWindowTests
                 Dim ask = My.Forms.Dialog1
                 Assert.True(ask.Visible)
                 ask.Button2.PerformClick()
-                Assert.False(main.Visible)
+                Assert.False(main.Visible Or Mapped(main))
                 Assert.True(main.NotifyIcon1.Visible)
                 main.打开ToolStripMenuItem.PerformClick()
                 main.RadioButton9.Checked = True
@@ -353,6 +390,7 @@ Public Class MainWindowTests
                 main.RadioButton8.Checked = True
                 main.ToolStripButton5.PerformClick()
                 Assert.True(main.IsDisposed)
+                Assert.False(main.NotifyIcon1.Visible)
             End Sub)
     End Sub
 
@@ -388,6 +426,9 @@ Public Class MainWindowTests
                 main.ToolStripComboBox1.SelectedIndex = 1
                 Assert.EndsWith("第二首歌的名字很长.wav", main.AxWindowsMediaPlayer1.URL)
                 Assert.Equal("1", main.Label3.Text)
+                TestApp.Pump(300)
+                Assert.Equal("00:05", main.Label18.Text)
+                Assert.True(main.停止ToolStripMenuItem1.Enabled)
                 Assert.True(main.Timer11.Enabled)
                 TestApp.Tick(main.Timer11, 10)
                 Assert.Equal("二首歌的名字", main.ToolStripComboBox1.Text)
@@ -400,6 +441,17 @@ Public Class MainWindowTests
                 Assert.Equal("二首歌的名字", main.歌名ToolStripMenuItem1.Text)
                 main.歌名ToolStripMenuItem1.PerformClick()
                 Assert.Equal("1", main.Label3.Text)
+                ' After 播放所选 the items name the ticked tracks that a click plays.
+                main.ToolStripButton19.PerformClick()
+                My.Forms.Form3.ListView1.Items(0).Checked = True
+                My.Forms.Form3.ListView1.Items(2).Checked = True
+                My.Forms.Form3.播放所选ToolStripMenuItem.PerformClick()
+                TestApp.Tick(main.Timer12)
+                Assert.Equal("第三首", main.歌名ToolStripMenuItem1.Text)
+                main.歌名ToolStripMenuItem1.PerformClick()
+                Assert.Equal("2", main.Label3.Text)
+                TestApp.Tick(main.Timer12)
+                Assert.Equal("第一首", main.歌名ToolStripMenuItem.Text)
             End Sub)
     End Sub
 

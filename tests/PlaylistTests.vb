@@ -69,6 +69,31 @@ Public Class PlaylistTests
             End Sub)
     End Sub
 
+    ' Opened again from the right-click menu and from the tray: each switches the show and close
+    ' items and buttons, and the rows keep their ticks, which 添加到 takes the paths by.
+    <Fact>
+    Public Sub ReopeningTheListSwitchesItsItemsAndKeepsTheTicks()
+        TestApp.Run(
+            Sub(folder)
+                Dim f = Open(folder, {"L0", "L1"}, "a.wav", "b.wav", "c.wav")
+                Dim main = My.Forms.Form1
+                f.ListView1.Items(0).Checked = True
+                f.ListView1.Items(2).Checked = True
+                For Each item In {main.显示列表ToolStripMenuItem, main.显示列表ToolStripMenuItem1}
+                    main.关闭列表ToolStripMenuItem1.PerformClick()
+                    item.PerformClick()
+                    Assert.True(main.ToolStripButton24.Available And main.关闭列表ToolStripMenuItem.Available And main.关闭列表ToolStripMenuItem1.Available)
+                    Assert.False(main.ToolStripButton19.Available Or main.显示列表ToolStripMenuItem.Available)
+                    Assert.Equal({0, 2}, My.Forms.Form3.ListView1.CheckedIndices.Cast(Of Integer)())
+                Next
+                f = My.Forms.Form3
+                TestApp.Pump(500)
+                f.ToolStripMenuItem3.PerformClick()
+                Assert.Equal({"a.wav", "c.wav"}, Lines(folder, "L12.txt"))
+                Assert.Equal({Track(folder, "a.wav"), Track(folder, "c.wav")}, Lines(folder, "L13.txt"))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AddFilesAndAFolder()
         TestApp.Run(
@@ -109,11 +134,15 @@ Public Class PlaylistTests
                 f.ComboBox1.SelectedIndex = 2
                 Assert.EndsWith("c.wav", main.AxWindowsMediaPlayer1.URL)
                 Assert.Equal(Color.LightBlue, f.ListView1.Items(2).BackColor)
+                TestApp.Pump(300)
                 f.ListView1.Items(0).Checked = True
                 f.ListView1.Items(2).Checked = True
                 f.播放所选ToolStripMenuItem.PerformClick()
                 Assert.EndsWith("a.wav", main.AxWindowsMediaPlayer1.URL)
                 Assert.True(main.Timer9.Enabled)
+                TestApp.Pump(300)
+                Assert.Equal("1/3", f.Label2.Text)
+                Assert.Equal(Color.LightBlue, f.ListView1.Items(0).BackColor)
                 Assert.Equal({"a.wav", "c.wav"}, main.CheckedListBox2.CheckedItems.Cast(Of String)())
             End Sub)
     End Sub
@@ -202,12 +231,16 @@ Public Class PlaylistTests
                 Assert.Equal({"默认", "我的最爱"}, Items(f.CheckedListBox1))
                 TestApp.Answer(Track(folder, "c.wav"))
                 f.ToolStripSplitButton3.PerformButtonClick()
-                f.ListView1.Items(0).Selected = True
                 TestApp.Answer("二")
                 f.新建列表ToolStripMenuItem.PerformClick()
                 Assert.Equal({"c.wav"}, Lines(folder, "我的最爱2.txt"))
                 Assert.Equal({"默认", "我的最爱", "二"}, Items(main.CheckedListBox1))
                 Assert.Equal("2", Lines(folder, "j.txt")(0))
+                ' A list just made and still empty has no <name>4.txt and no row to select.
+                TestApp.Answer("三")
+                f.ToolStripButton1.PerformClick()
+                Assert.Equal({main.Label3.Text}, Lines(folder, "二4.txt"))
+                Assert.Equal({"默认", "我的最爱", "二", "三"}, Items(main.CheckedListBox1))
             End Sub)
     End Sub
 
@@ -278,11 +311,13 @@ Public Class PlaylistTests
                 Dim page = Function() {f.ToolStripMenuItem2, f.ToolStripMenuItem3, f.ToolStripMenuItem4, f.ToolStripMenuItem5, f.ToolStripMenuItem6}.Where(Function(m) m.Available).Select(Function(m) m.Text)
                 TestApp.Pump(500)
                 Assert.Equal({"L0", "L1", "L2", "L3", "L4"}, page())
+                Assert.False(f.ToolStripMenuItem2.Enabled)
                 Assert.Equal("6至10", f.ToolStripMenuItem12.Text)
                 Assert.False(f.ToolStripMenuItem7.Available)
                 f.ToolStripMenuItem12.PerformClick()
                 TestApp.Pump(500)
                 Assert.Equal({"L5", "L6", "L7", "L8", "L9"}, page())
+                Assert.True(f.ToolStripMenuItem2.Enabled)
                 Assert.Equal({"1至5", "11至12"}, {f.ToolStripMenuItem7.Text, f.ToolStripMenuItem12.Text})
                 f.ToolStripMenuItem12.PerformClick()
                 TestApp.Pump(500)

@@ -3,9 +3,9 @@
 # Debian's packages where they are missing.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xauth >/dev/null; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xauth >/dev/null || ! command -v xwininfo >/dev/null; then
   apt-get update
-  apt-get install -y mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth
+  apt-get install -y mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth x11-utils
 fi
 # A scratch HOME and TMPDIR for the run: Mono's file dialogs keep their last folder in
 # HOME/.mono, and each test makes its working folder in TMPDIR.
