@@ -321,6 +321,7 @@ Partial Public Class Form1
         Else
             Me.AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
             Me.Timer2.Enabled = True
+            If ToolStrip2.Visible = False Then Timer5.Enabled = True
             ' A single opened file is not a list track. Clearing RadioButton5 makes Timer9 restart
             ' the list from item 0 when this file stops.
             Me.RadioButton5.Checked = False

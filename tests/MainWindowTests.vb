@@ -318,7 +318,8 @@ Public Class MainWindowTests
             Sub(folder)
                 Dim main = TestApp.Start()
                 main.ToolStripButton3.PerformClick()
-                For Each open In {main.ToolStripButton7, main.ToolStripButton4}
+                ' The tray's 打开文件 is kept in step with ToolStripButton4.
+                For Each open As ToolStripItem In {main.ToolStripButton7, main.ToolStripButton4, main.打开文件ToolStripMenuItem}
                     TestApp.Answer(TestApp.Wav(Path.Combine(folder, open.Name.Substring(15) & ".wav"), 5))
                     open.PerformClick()
                     Assert.True(main.Timer5.Enabled)
