@@ -364,14 +364,20 @@ Partial Public Class Form1
         AboutBox1.Show()
     End Sub
     Private Sub 增加音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 增加音量ToolStripMenuItem.Click
-        ' Volume and TrackBar1 move together so the slider matches the player. A TrackBar value
-        ' outside its Minimum–Maximum range throws, and this handler has no Catch.
-        AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume + 5
-        TrackBar1.Value += 5
+        Try
+            ' Volume and TrackBar1 move together so the slider matches the player; at either end
+            ' the slider's range stops the step and both stay where they are.
+            AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume + 5
+            TrackBar1.Value += 5
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub 降低音量ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 降低音量ToolStripMenuItem.Click
-        AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume - 5
-        TrackBar1.Value -= 5
+        Try
+            AxWindowsMediaPlayer1.settings.volume = AxWindowsMediaPlayer1.settings.volume - 5
+            TrackBar1.Value -= 5
+        Catch ex As Exception
+        End Try
     End Sub
     Private Sub 静音ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 静音ToolStripMenuItem.Click
         AxWindowsMediaPlayer1.settings.mute = True

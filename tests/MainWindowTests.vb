@@ -266,6 +266,25 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub VolumeStaysAtEitherEnd()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.Start()
+                Dim settings = main.AxWindowsMediaPlayer1.settings
+                main.TrackBar1.Value = 100
+                TestApp.Raise(main.TrackBar1, "OnScroll")
+                main.增加音量ToolStripMenuItem.PerformClick()
+                Assert.Equal(100, settings.volume)
+                Assert.Equal(100, main.TrackBar1.Value)
+                main.TrackBar1.Value = 0
+                TestApp.Raise(main.TrackBar1, "OnScroll")
+                main.降低音量ToolStripMenuItem.PerformClick()
+                Assert.Equal(0, settings.volume)
+                Assert.Equal(0, main.TrackBar1.Value)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TitleScrollsAndClockShowsTheDate()
         TestApp.Run(
             Sub(folder)
