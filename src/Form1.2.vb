@@ -103,6 +103,7 @@ Partial Public Class Form1
     g.DrawLine(mp1, 0, Size.Height - 2, Size.Width, Size.Height - 2)        '下边框
     g.DrawLine(mp0, Size.Width - 1, 0, Size.Width - 1, Size.Height)          '边框 
     g.DrawLine(mp1, Size.Width - 2, 0, Size.Width - 2, Size.Height)          '边框 
+    g.Dispose()
   End Sub
 
   '进度提示
@@ -472,12 +473,12 @@ Partial Public Class Form1
     Catch ex As Exception
     End Try
     ' This sits outside the Try, so the tray text updates even when the progress code above
-    ' failed.
+    ' failed. NotifyIcon.Text takes at most 63 characters, so a long name is cut there.
     If NotifyIcon1.Visible = True Then
       If AxWindowsMediaPlayer1.playState = 3 Then
-        NotifyIcon1.Text = "正在播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL)
+        NotifyIcon1.Text = Mid("正在播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), 1, 63)
       ElseIf AxWindowsMediaPlayer1.playState = 2 Then
-        NotifyIcon1.Text = "暂停播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL)
+        NotifyIcon1.Text = Mid("暂停播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), 1, 63)
       End If
     End If
   End Sub

@@ -38,16 +38,17 @@ Partial Public Class Form1
         For i = 0 To CheckedListBox2.Items.Count - 1
             Dim fi As New FileInfo(CheckedListBox3.Items(i))
             ' Bytes are converted to megabytes and then rounded to two decimals through Format.
-            ' For 3,670,016 bytes: 3670016 / 1024 / 1024 = 3.5, shown as "3.5M".
-            Dim size As Double = fi.Length / 1024 / 1024
-            size = Format(size, ".##")
+            ' For 3,670,016 bytes: 3670016 / 1024 / 1024 = 3.5, shown as "3.5M". A file no longer
+            ' on disk, or under 5 KB, shows "0M".
+            Dim size As Double = If(fi.Exists, fi.Length, 0) / 1024 / 1024
+            size = Format(size, "0.##")
             Form3.ListView1.Items.Add(i + 1)
             Form3.ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             Form3.ListView1.Items(i).SubItems.Add(size & "M")
         Next
         ' The current row is highlighted only while a playlist track is playing. Label3 supplies
-        ' its index.
-        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying And Me.RadioButton5.Checked = True Then
+        ' its index, which a removal from the list can leave past its end.
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying And Me.RadioButton5.Checked = True And Me.Label3.Text < CheckedListBox2.Items.Count Then
             Dim j As Integer
             j = Me.Label3.Text
             Form3.ListView1.Items(j).BackColor = Color.LightBlue
@@ -129,7 +130,7 @@ Partial Public Class Form1
             Form5.Timer6.Enabled = True
             Form5.ToolStripLabel1.Size = New Size(195, 22)
             If Form5.ListView4.Visible = True Then
-                Timer8.Enabled = True
+                Form5.Timer8.Enabled = True
             End If
             Form5.ListView3.Visible = False
             Form5.ListView4.Visible = False
@@ -283,10 +284,13 @@ Partial Public Class Form1
             End Try
         Else
             ' No playlist track has been picked yet (RadioButton5 clear), so this loads the first
-            ' entry without calling play.
-            AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
-            CheckedListBox2.SelectedIndex = 0
-            Label3.Text = 0
+            ' entry without calling play. With an empty list there is none, and nothing changes.
+            Try
+                AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
+                CheckedListBox2.SelectedIndex = 0
+                Label3.Text = 0
+            Catch ex As Exception
+            End Try
         End If
         If Form5.Visible = True Then
             Form5.RadioButton2.Checked = True
@@ -348,10 +352,13 @@ Partial Public Class Form1
             Catch ex As Exception
             End Try
         Else
-            AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
-            CheckedListBox2.SelectedIndex = 0
-            If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
-            Label3.Text = 0
+            Try
+                AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
+                CheckedListBox2.SelectedIndex = 0
+                If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
+                Label3.Text = 0
+            Catch ex As Exception
+            End Try
         End If
         If Form5.Visible = True Then
             Form5.RadioButton2.Checked = True

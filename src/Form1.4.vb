@@ -18,8 +18,9 @@ Partial Public Class Form1
             Me.TrackBar4.Maximum = Len(System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL))
             ' The increment comes before Mid, so the start position is never 0 while Mid reads it.
             ' For a 20-character title, the 15-character window starts at 1, 2 … 20, then the
-            ' counter resets.
-            Me.TrackBar4.Value += 1
+            ' counter resets. A shorter title than the last leaves the counter at or past its new
+            ' Maximum, and the step wraps it to 1.
+            Me.TrackBar4.Value = Me.TrackBar4.Value Mod Me.TrackBar4.Maximum + 1
             Me.ToolStripLabel2.Text = Mid(System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), Me.TrackBar4.Value, 15)
             ' At the last position only the final character shows. Resetting to 0 makes the next
             ' tick start again at position 1.
@@ -53,7 +54,7 @@ Partial Public Class Form1
                 ' A title that fits is held for 20 ticks before the label switches to the position
                 ' display.
                 Me.TrackBar5.Maximum = 20
-                Me.TrackBar5.Value += 1
+                Me.TrackBar5.Value = Me.TrackBar5.Value Mod Me.TrackBar5.Maximum + 1
                 If Me.TrackBar5.Value = 20 Then
                     ' Hands off: Timer7 shows the position, and Timer8 later restarts this timer
                     ' and stops itself and Timer7.
@@ -69,7 +70,7 @@ Partial Public Class Form1
                 ' hand-off to Timer7 and Timer8.
                 Me.Timer6.Enabled = True
                 Me.TrackBar5.Maximum = Len(System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL))
-                Me.TrackBar5.Value += 1
+                Me.TrackBar5.Value = Me.TrackBar5.Value Mod Me.TrackBar5.Maximum + 1
                 ' Same stepping as Timer4, with a 9-character window.
                 Me.ToolStripLabel2.Text = Mid(System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), Me.TrackBar5.Value, 9)
                 If Me.TrackBar5.Value = Me.TrackBar5.Maximum Then
@@ -105,8 +106,12 @@ Partial Public Class Form1
     End Sub
     Private Sub Timer7_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer7.Tick
 
-        ' Displays elapsed time, a dash, then total length, e.g. "01:05—03:40".
-        ToolStripLabel2.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString & "—" & AxWindowsMediaPlayer1.currentMedia.durationString
+        ' Displays elapsed time, a dash, then total length, e.g. "01:05—03:40". With no media
+        ' loaded the label keeps its text.
+        Try
+            ToolStripLabel2.Text = AxWindowsMediaPlayer1.Ctlcontrols.currentPositionString & "—" & AxWindowsMediaPlayer1.currentMedia.durationString
+        Catch ex As Exception
+        End Try
 
     End Sub
     ''' <summary>
@@ -252,9 +257,9 @@ Partial Public Class Form1
             ' lists having the same length.
             Dim info As New FileInfo(CheckedListBox3.Items.Item(i))
             ' Converts bytes to MB. For example, 4,000,000 / 1,048,576 = 3.8147, which formats to
-            ' 3.81 and is shown as "3.81M".
-            Dim sizeMB As Double = info.Length / 1024 ^ 2
-            sizeMB = Format(sizeMB, ".##")
+            ' 3.81 and is shown as "3.81M". A file no longer on disk shows "0M".
+            Dim sizeMB As Double = If(info.Exists, info.Length, 0) / 1024 ^ 2
+            sizeMB = Format(sizeMB, "0.##")
             ' The first column is the 1-based row number. Row i in the ListView is item i in the
             ' lists.
             Form3.ListView1.Items.Add(i + 1)
@@ -267,8 +272,8 @@ Partial Public Class Form1
 
 
         ' A value of 3 is wmppsPlaying. The highlight only applies when playing from the list,
-        ' where Label3 holds the current 0-based index as text.
-        If Me.AxWindowsMediaPlayer1.playState = 3 And Me.RadioButton5.Checked = True Then
+        ' where Label3 holds the current 0-based index as text, while it is still in the list.
+        If Me.AxWindowsMediaPlayer1.playState = 3 And Me.RadioButton5.Checked = True And Me.Label3.Text < Me.CheckedListBox2.Items.Count Then
             Dim row As Integer
             row = Me.Label3.Text
             Form3.ListView1.Items.Item(row).BackColor = Color.LightBlue
@@ -386,7 +391,7 @@ Partial Public Class Form1
             Form5.Timer6.Enabled = True
             Form5.ToolStripLabel1.Size = New System.Drawing.Size(195, 22)
             If Form5.ListView4.Visible = True Then
-                Me.Timer8.Enabled = True
+                Form5.Timer8.Enabled = True
             End If
             Form5.ListView3.Visible = False
             Form5.ListView4.Visible = False

@@ -58,7 +58,7 @@ Partial Public Class Form1
             Form5.Timer6.Enabled = True
             Form5.ToolStripLabel1.Size = New System.Drawing.Size(195, 22)
             If Form5.ListView4.Visible = True Then
-                Timer8.Enabled = True
+                Form5.Timer8.Enabled = True
             End If
             Form5.ListView3.Visible = False
 
@@ -128,9 +128,9 @@ Partial Public Class Form1
             ' CheckedListBox2, so this loop needs the two lists to have the same length.
             Dim fileInfo As New FileInfo(CheckedListBox3.Items(i))
             ' Bytes to megabytes, rounded to two decimals by Format and read back as a Double.
-            ' Example: 3,670,016 bytes gives 3.5 and shows "3.5M".
-            Dim sizeMB As Double = fileInfo.Length / (1024 * 1024)
-            sizeMB = Format(sizeMB, ".##")
+            ' Example: 3,670,016 bytes gives 3.5 and shows "3.5M"; a file no longer on disk "0M".
+            Dim sizeMB As Double = If(fileInfo.Exists, fileInfo.Length, 0) / (1024 * 1024)
+            sizeMB = Format(sizeMB, "0.##")
             Form3.ListView1.Items.Add(CStr(i + 1))
             Form3.ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             Form3.ListView1.Items(i).SubItems.Add(CStr(sizeMB) & "M")
@@ -142,8 +142,8 @@ Partial Public Class Form1
         End If
 
         ' The playing row is highlighted only when the track came from the playlist, because only
-        ' then does Label3 index into it.
-        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying And RadioButton5.Checked = True Then
+        ' then does Label3 index into it, while a removal has not left it past the end.
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying And RadioButton5.Checked = True And Label3.Text < CheckedListBox2.Items.Count Then
             Dim playingIndex As Integer = CInt(Label3.Text)
             Form3.ListView1.Items(playingIndex).BackColor = Color.LightBlue
         End If
@@ -305,10 +305,13 @@ Partial Public Class Form1
             End Try
         Else
             ' RadioButton5 unchecked means the current track did not come from the playlist, so
-            ' stepping restarts at item 0.
-            AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
-            CheckedListBox2.SelectedIndex = 0
-            Label3.Text = 0
+            ' stepping restarts at item 0; an empty list has none, and nothing changes.
+            Try
+                AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
+                CheckedListBox2.SelectedIndex = 0
+                Label3.Text = 0
+            Catch ex As Exception
+            End Try
 
         End If
         If Form5.Visible = True Then
@@ -371,10 +374,13 @@ Partial Public Class Form1
 
             End Try
         Else
-            AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
-            CheckedListBox2.SelectedIndex = 0
-            If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
-            Label3.Text = 0
+            Try
+                AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(0)
+                CheckedListBox2.SelectedIndex = 0
+                If Form3.Visible Then Form3.CheckedListBox2.SelectedIndex = 0
+                Label3.Text = 0
+            Catch ex As Exception
+            End Try
 
         End If
         If Form5.Visible = True Then
@@ -395,14 +401,15 @@ Partial Public Class Form1
             ' the same order as CheckedListBox3.
             AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(ToolStripComboBox1.SelectedIndex)
             CheckedListBox2.SelectedIndex = ToolStripComboBox1.SelectedIndex
+            ' The row that was playing, read before Label3 takes the new index.
+            Dim playingIndex As Integer = CInt(Label3.Text)
             Label3.Text = ToolStripComboBox1.SelectedIndex
             RadioButton5.Checked = True
             Timer11.Enabled = True
             Timer2.Enabled = True
             If Form3.Visible = True Then
                 Form3.Timer1.Enabled = True
-                Dim playingIndex As Integer = CInt(Label3.Text)
-                Form3.ListView1.Items(playingIndex).BackColor = Color.LightGreen
+                If playingIndex < Form3.ListView1.Items.Count Then Form3.ListView1.Items(playingIndex).BackColor = Color.LightGreen
                 Form3.CheckedListBox2.SelectedIndex = ToolStripComboBox1.SelectedIndex
                 Form3.ListView1.Items(ToolStripComboBox1.SelectedIndex).BackColor = Color.LightBlue
             End If

@@ -198,9 +198,11 @@ Partial Public Class Form1
                     sr.Close()
                 End Using
 
-                ' An empty l10.txt adds "默认" without selecting it, and no track lists are read.
+                ' An empty l10.txt adds "默认" and selects it, so closing saves to its files; no track
+                ' lists are read.
                 If CheckedListBox1.Items.Count = 0 Then
                     CheckedListBox1.Items.Add("默认")
+                    CheckedListBox1.SelectedIndex = 0
                 Else
                     Try
                         Dim ni As String
@@ -246,8 +248,8 @@ Partial Public Class Form1
             For p = 0 To CheckedListBox3.Items.Count - 1
                 Dim PY As New FileInfo(CheckedListBox3.Items(p))
                 If Not PY.Exists Then
-                    CheckedListBox2.Items.Remove(CheckedListBox2.Items(p))
-                    CheckedListBox3.Items.Remove(CheckedListBox3.Items(p))
+                    CheckedListBox2.Items.RemoveAt(p)
+                    CheckedListBox3.Items.RemoveAt(p)
                     Exit For
                 End If
             Next
@@ -306,13 +308,13 @@ Partial Public Class Form1
         End If
 
 
-        ' Surrounding quotes are trimmed from the argument. The extension test is case-sensitive,
-        ' so ".MP3" is not played. A relative path resolves against the current directory.
+        ' Surrounding quotes are trimmed from the argument. The extension test ignores case, so
+        ' ".MP3" is played too. A relative path resolves against the current directory.
         Dim cmdLine$ = Command().Trim(""""c)
 
         Dim ex3 As String
 
-        ex3 = Path.GetExtension(cmdLine)
+        ex3 = LCase(Path.GetExtension(cmdLine))
         If Len(cmdLine) > 0 Then
             If ex3 = ".mp3" Or ex3 = ".wma" Or ex3 = ".wav" Then
 

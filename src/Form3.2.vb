@@ -123,6 +123,9 @@ Partial Public Class Form3
         ggh = CheckedListBox1.SelectedItem & "3.txt"
         fi = New FileInfo(dd & ggh)
         fi.Delete()
+        ggh = CheckedListBox1.SelectedItem & "4.txt"
+        fi = New FileInfo(dd & ggh)
+        fi.Delete()
         CheckedListBox1.Items.Remove(CheckedListBox1.SelectedItem)
         ' Form1's list is trimmed through its own selection, which must match this form's.
         Form1.CheckedListBox1.Items.Remove(Form1.CheckedListBox1.SelectedItem)
@@ -174,18 +177,20 @@ Partial Public Class Form3
                 Loop Until dddd Is Nothing
                 ptt.Close()
             End Using
-            ' t and n are both 0, so this runs one pass. Exit For stops at the first path whose
-            ' file is missing, because removing an item shifts the later indexes.
+            ' n is the number of paths, so up to one pass runs for each and every missing one goes.
+            ' Exit For stops at the first path whose file is missing, because removing an item
+            ' shifts the later indexes.
+            n = CheckedListBox3.Items.Count
             While t <= n
                 For i = 0 To CheckedListBox3.Items.Count - 1
                     Dim fl As New FileInfo(CheckedListBox3.Items(i))
                     If fl.Exists = False Then
-                        Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-                        Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
-                        CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-                        CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
-                        Form1.ToolStripComboBox1.Items.Remove(Form1.ToolStripComboBox1.Items(i))
-                        ComboBox1.Items.Remove(ComboBox1.Items(i))
+                        Form1.CheckedListBox2.Items.RemoveAt(i)
+                        Form1.CheckedListBox3.Items.RemoveAt(i)
+                        CheckedListBox2.Items.RemoveAt(i)
+                        CheckedListBox3.Items.RemoveAt(i)
+                        Form1.ToolStripComboBox1.Items.RemoveAt(i)
+                        ComboBox1.Items.RemoveAt(i)
                         Exit For
                     End If
                 Next
@@ -198,8 +203,8 @@ Partial Public Class Form3
                 Dim file As New FileInfo(CheckedListBox3.Items(q))
                 ' Size in MB, kept to at most two decimals. For example, 3,670,016 bytes gives 3.5
                 ' and shows "3.5M".
-                Dim mb = file.Length / 1024 / 1024
-                mb = Format((mb), ".##")
+                Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
+                mb = Format((mb), "0.##")
                 ListView1.Items.Add(q + 1)
                 ListView1.Items(q).SubItems.Add(CheckedListBox2.Items(q))
                 ListView1.Items(q).SubItems.Add(mb & "M")
@@ -228,16 +233,16 @@ Partial Public Class Form3
         ggh = CheckedListBox1.SelectedItem & "2.txt"
         Dim fi As New FileInfo(dd & ggh)
         ' CopyTo throws if the target name already exists. That stops the rename before the old
-        ' file is deleted. All three files must exist.
-        fi.CopyTo(dd & "\" & b & "2.txt")
+        ' file is deleted. A list made in this session has no files yet, and none are copied.
+        If fi.Exists Then fi.CopyTo(dd & "\" & b & "2.txt")
         fi.Delete()
         ggh = CheckedListBox1.SelectedItem & "3.txt"
         fi = New FileInfo(dd & ggh)
-        fi.CopyTo(dd & "\" & b & "3.txt")
+        If fi.Exists Then fi.CopyTo(dd & "\" & b & "3.txt")
         fi.Delete()
         ggh = CheckedListBox1.SelectedItem & "4.txt"
         fi = New FileInfo(dd & ggh)
-        fi.CopyTo(dd & "\" & b & "4.txt")
+        If fi.Exists Then fi.CopyTo(dd & "\" & b & "4.txt")
         fi.Delete()
         CheckedListBox1.Items.Add(b)
         Form1.CheckedListBox1.Items.Add(b)
@@ -261,6 +266,7 @@ Partial Public Class Form3
         Dim dd As String
         dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         Dim I, T As Integer
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim p As Integer = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         I = ListView1.Items.IndexOf(ListView1.SelectedItems(0)) + 2
         Dim b = InputBox("请输入新的歌名！", "歌名重命名！", ListView1.SelectedItems(0).SubItems(1).Text)
@@ -278,10 +284,10 @@ Partial Public Class Form3
         u.Delete()
         CheckedListBox2.Items.Add(b)
         Form1.CheckedListBox2.Items.Add(b)
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(p))
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(p))
-        Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(p))
-        Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(p))
+        CheckedListBox2.Items.RemoveAt(p)
+        CheckedListBox3.Items.RemoveAt(p)
+        Form1.CheckedListBox2.Items.RemoveAt(p)
+        Form1.CheckedListBox3.Items.RemoveAt(p)
         ' This is the same rotation as the list rename, so the new name and path land at index p
         ' in all four lists.
         While I <= CheckedListBox2.Items.Count
@@ -289,10 +295,10 @@ Partial Public Class Form3
             CheckedListBox3.Items.Add(CheckedListBox3.Items(p))
             Form1.CheckedListBox2.Items.Add(Form1.CheckedListBox2.Items(p))
             Form1.CheckedListBox3.Items.Add(Form1.CheckedListBox3.Items(p))
-            CheckedListBox2.Items.Remove(CheckedListBox2.Items(p))
-            CheckedListBox3.Items.Remove(CheckedListBox3.Items(p))
-            Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(p))
-            Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(p))
+            CheckedListBox2.Items.RemoveAt(p)
+            CheckedListBox3.Items.RemoveAt(p)
+            Form1.CheckedListBox2.Items.RemoveAt(p)
+            Form1.CheckedListBox3.Items.RemoveAt(p)
             I = I + 1
         End While
         ' The combos are rebuilt from CheckedListBox2 so they follow its new order.
@@ -310,8 +316,8 @@ Partial Public Class Form3
         Dim tt As Integer
         For tt = 0 To CheckedListBox2.Items.Count - 1
             Dim file As New FileInfo(CheckedListBox3.Items(tt))
-            Dim mb = file.Length / 1024 / 1024
-            mb = Format((mb), ".##")
+            Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
+            mb = Format((mb), "0.##")
             ListView1.Items.Add(tt + 1)
             ListView1.Items(tt).SubItems.Add(CheckedListBox2.Items(tt))
             ListView1.Items(tt).SubItems.Add(mb & "M")
@@ -325,12 +331,13 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 从列表删除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 从列表删除ToolStripMenuItem.Click
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim p As Integer = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         ' Only the lists change. The song file stays on disk.
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(p))
-        Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(p))
-        Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(p))
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(p))
+        CheckedListBox3.Items.RemoveAt(p)
+        Form1.CheckedListBox3.Items.RemoveAt(p)
+        Form1.CheckedListBox2.Items.RemoveAt(p)
+        CheckedListBox2.Items.RemoveAt(p)
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.Items.Clear()
@@ -340,8 +347,8 @@ Partial Public Class Form3
         ' row added just before it.
         For p = 0 To CheckedListBox2.Items.Count - 1
             Dim file As New FileInfo(CheckedListBox3.Items(p))
-            Dim mb = file.Length / 1024 / 1024
-            mb = Format((mb), ".##")
+            Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
+            mb = Format((mb), "0.##")
             ListView1.Items.Add(p + 1)
             ListView1.Items(p).SubItems.Add(CheckedListBox2.Items(p))
             ListView1.Items(p).SubItems.Add(mb & "M")

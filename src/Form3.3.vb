@@ -20,24 +20,22 @@ Partial Public Class Form3
 
     Private Sub 删除文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem.Click
         Dim si As Integer
-        ' SelectedItems(0) throws when no row is selected. The row index doubles as the index into
-        ' both checked lists because ListView1 is rebuilt from them in the same order.
+        ' With no row selected nothing happens. The row index doubles as the index into both
+        ' checked lists because ListView1 is rebuilt from them in the same order.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
         ' The file is deleted before any list changes. If Delete throws, the lists still match the
         ' disk.
         myfileg.Delete()
-        Dim delName As Object = CheckedListBox2.Items.Item(si)
-        Dim delPath As Object = CheckedListBox3.Items.Item(si)
-        ' Remove by value drops the first equal entry. With duplicate names or paths, the entry
-        ' removed may not be the one at si.
-        CheckedListBox2.Items.Remove(delName)
-        CheckedListBox3.Items.Remove(delPath)
+        ' The entry at si goes, even where another track has the same name.
+        CheckedListBox2.Items.RemoveAt(si)
+        CheckedListBox3.Items.RemoveAt(si)
 
         ' Form1 keeps a mirror of both lists. Every add and delete must touch both forms to keep
         ' them the same.
-        Form1.CheckedListBox2.Items.Remove(delName)
-        Form1.CheckedListBox3.Items.Remove(delPath)
+        Form1.CheckedListBox2.Items.RemoveAt(si)
+        Form1.CheckedListBox3.Items.RemoveAt(si)
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.Items.Clear()
@@ -49,11 +47,10 @@ Partial Public Class Form3
             Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
             ' The ^ binds before /, so this is Length / 1048576: 3,670,016 bytes gives 3.5, shown
             ' as "3.5M".
-            Dim myfilg As Double = myfilh.Length / 1024 ^ 2
-            ' Format returns a string that is converted back to Double. This trims to two decimals
-            ' and drops the bare trailing point: 5 formats as "5." and shows as "5M", and 0.25
-            ' formats as ".25" and shows as "0.25M".
-            myfilg = Format(myfilg, ".##")
+            Dim myfilg As Double = If(myfilh.Exists, myfilh.Length, 0) / 1024 ^ 2
+            ' Format returns a string that is converted back to Double. This trims to two decimals:
+            ' 5 shows as "5M", 0.25 as "0.25M", and a file under 5 KB or no longer on disk as "0M".
+            myfilg = Format(myfilg, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
             ListView1.Items(i).SubItems.Add(myfilg & "M")
@@ -68,6 +65,7 @@ Partial Public Class Form3
     Private Sub 转存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 转存ToolStripMenuItem.Click
         Dim sfileg As String
         Dim si As Integer
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         With SaveFileDialog1
             .Title = "保存文件！"
@@ -80,9 +78,8 @@ Partial Public Class Form3
             sfileg = SaveFileDialog1.FileName
             If sfileg <> "" Then
                 Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
-                ' CopyTo without an overwrite flag raises IOException if the target exists, even
-                ' after the dialog's overwrite prompt.
-                myfileg.CopyTo(sfileg)
+                ' The dialog has already asked before an existing file is replaced.
+                myfileg.CopyTo(sfileg, True)
             End If
         End If
     End Sub
@@ -119,8 +116,8 @@ Partial Public Class Form3
         ListView1.Items.Clear()
         For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
             Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
-            Dim myfilg As Double = myfilh.Length / 1024 ^ 2
-            myfilg = Format(myfilg, ".##")
+            Dim myfilg As Double = If(myfilh.Exists, myfilh.Length, 0) / 1024 ^ 2
+            myfilg = Format(myfilg, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
             ListView1.Items(i).SubItems.Add(myfilg & "M")
@@ -352,12 +349,11 @@ Partial Public Class Form3
         fInfo = New System.IO.FileInfo(ggh)
         If fInfo.Exists() = True Then
             Using wrf As New System.IO.StreamWriter(ggh, True)
-                ' This tests ListView1's checks while the names file above tested
-                ' CheckedListBox2's. The two files stay line-aligned only while both sets of
-                ' checks agree, as the check-all and uncheck-all handlers keep them.
-                If ListView1.CheckedItems.Count = 0 Then
+                ' This tests CheckedListBox2's checks, as the names file above does, so the two
+                ' files stay line-aligned.
+                If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(CheckedListBox3.Items(pr))
-                ElseIf ListView1.CheckedItems.Count > 0 Then
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
                     For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                             wrf.WriteLine(CheckedListBox3.Items(j))
@@ -369,9 +365,9 @@ Partial Public Class Form3
 
         ElseIf fInfo.Exists = False Then
             Using wrf As System.IO.StreamWriter = fInfo.CreateText
-                If ListView1.CheckedItems.Count = 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(CheckedListBox3.Items(pr))
-                ElseIf ListView1.CheckedItems.Count > 0 Then
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
                     For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                             wrf.WriteLine(CheckedListBox3.Items(j))
@@ -420,9 +416,9 @@ Partial Public Class Form3
         fInfo = New System.IO.FileInfo(ggh)
         If fInfo.Exists() = True Then
             Using wrf As New System.IO.StreamWriter(ggh, True)
-                If ListView1.CheckedItems.Count = 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(CheckedListBox3.Items(pr))
-                ElseIf ListView1.CheckedItems.Count > 0 Then
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
                     For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                             wrf.WriteLine(CheckedListBox3.Items(j))
@@ -434,9 +430,9 @@ Partial Public Class Form3
 
         ElseIf fInfo.Exists = False Then
             Using wrf As System.IO.StreamWriter = fInfo.CreateText
-                If ListView1.CheckedItems.Count = 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(CheckedListBox3.Items(pr))
-                ElseIf ListView1.CheckedItems.Count > 0 Then
+                ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
                     For j As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                             wrf.WriteLine(CheckedListBox3.Items(j))

@@ -53,8 +53,8 @@ Partial Public Class Form3
         fif = New FileInfo(ggh)
         If fif.Exists Then
             Using sw As StreamWriter = New StreamWriter(ggh, True)
-                If ListView1.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
-                If ListView1.CheckedItems.Count > 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
+                If CheckedListBox2.CheckedItems.Count > 0 Then
                     ' The check states come from CheckedListBox2 while the items come from
                     ' CheckedListBox3. This relies on the two lists staying index-aligned.
                     For b = 0 To CheckedListBox2.Items.Count - 1
@@ -68,8 +68,8 @@ Partial Public Class Form3
                 Dim myfile As StreamWriter
                 myfile = fif.CreateText
                 Using myfile
-                    If ListView1.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
-                    If ListView1.CheckedItems.Count > 0 Then
+                    If CheckedListBox2.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
+                    If CheckedListBox2.CheckedItems.Count > 0 Then
                         For b = 0 To CheckedListBox2.Items.Count - 1
                             If CheckedListBox2.GetItemCheckState(b) = CheckState.Checked Then myfile.WriteLine(CheckedListBox3.Items(b))
                         Next
@@ -115,8 +115,8 @@ Partial Public Class Form3
         fif = New FileInfo(ggh)
         If fif.Exists Then
             Using sw As StreamWriter = New StreamWriter(ggh, True)
-                If ListView1.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
-                If ListView1.CheckedItems.Count > 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
+                If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1
                         If CheckedListBox2.GetItemCheckState(b) = CheckState.Checked Then sw.WriteLine(CheckedListBox3.Items(b))
                     Next
@@ -128,8 +128,8 @@ Partial Public Class Form3
                 Dim myfile As StreamWriter
                 myfile = fif.CreateText
                 Using myfile
-                    If ListView1.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
-                    If ListView1.CheckedItems.Count > 0 Then
+                    If CheckedListBox2.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
+                    If CheckedListBox2.CheckedItems.Count > 0 Then
                         For b = 0 To CheckedListBox2.Items.Count - 1
                             If CheckedListBox2.GetItemCheckState(b) = CheckState.Checked Then myfile.WriteLine(CheckedListBox3.Items(b))
                         Next
@@ -174,8 +174,8 @@ Partial Public Class Form3
         fif = New FileInfo(ggh)
         If fif.Exists Then
             Using sw As StreamWriter = New StreamWriter(ggh, True)
-                If ListView1.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
-                If ListView1.CheckedItems.Count > 0 Then
+                If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
+                If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1
                         If CheckedListBox2.GetItemCheckState(b) = CheckState.Checked Then sw.WriteLine(CheckedListBox3.Items(b))
                     Next
@@ -187,8 +187,8 @@ Partial Public Class Form3
                 Dim myfile As StreamWriter
                 myfile = fif.CreateText
                 Using myfile
-                    If ListView1.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
-                    If ListView1.CheckedItems.Count > 0 Then
+                    If CheckedListBox2.CheckedItems.Count = 0 Then myfile.WriteLine(CheckedListBox3.Items(k))
+                    If CheckedListBox2.CheckedItems.Count > 0 Then
                         For b = 0 To CheckedListBox2.Items.Count - 1
                             If CheckedListBox2.GetItemCheckState(b) = CheckState.Checked Then myfile.WriteLine(CheckedListBox3.Items(b))
                         Next
@@ -224,8 +224,9 @@ Partial Public Class Form3
         End If
         If CheckedListBox1.Items.Count - t <= 0 Then
             ToolStripMenuItem12.Visible = False
-            ' After a short last page, t=13 gives "6至10" for the previous page.
-            ToolStripMenuItem7.Text = CStr(t - t Mod 5 - 4) & "至" & CStr(t - t Mod 5)
+            ' After a short last page, t=13 gives "6至10" for the previous page, as t=15 does
+            ' after a full one.
+            ToolStripMenuItem7.Text = CStr(t - (t - 1) Mod 5 - 5) & "至" & CStr(t - (t - 1) Mod 5 - 1)
         ElseIf CheckedListBox1.Items.Count - t > 0 And CheckedListBox1.Items.Count - t <= 5 Then
             ToolStripMenuItem7.Text = CStr(t - t Mod 5 - 9) & "至" & CStr(t - t Mod 5 - 5)
             ToolStripMenuItem12.Text = CStr(t + 1) & "至" & CStr(CheckedListBox1.Items.Count)
@@ -321,7 +322,8 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 复制ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 复制ToolStripMenuItem.Click
-        ' A row must be selected, because SelectedItems(0) is read without a check.
+        ' With no row selected nothing is copied.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Clipboard.SetText(ListView1.SelectedItems(0).SubItems(1).Text)
     End Sub
 
@@ -372,14 +374,13 @@ Partial Public Class Form3
         Do
             For x = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(x).Checked = True Then
-                    ' Form1's lists are searched by value using this form's item at x. This must
-                    ' run before the local items at x are removed, and with duplicate entries only
-                    ' one match is removed.
-                    Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(x))
-                    Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(x))
+                    ' Form1's lists hold the same entries at the same indexes, so row x goes from
+                    ' all four, even where two tracks share a name.
+                    Form1.CheckedListBox2.Items.RemoveAt(x)
+                    Form1.CheckedListBox3.Items.RemoveAt(x)
 
-                    CheckedListBox2.Items.Remove(CheckedListBox2.Items(x))
-                    CheckedListBox3.Items.Remove(CheckedListBox3.Items(x))
+                    CheckedListBox2.Items.RemoveAt(x)
+                    CheckedListBox3.Items.RemoveAt(x)
                     ListView1.Items.RemoveAt(x)
                     Exit For
                 End If
@@ -393,16 +394,15 @@ Partial Public Class Form3
         ' The rows and both drop-downs are rebuilt from CheckedListBox2 and CheckedListBox3 so
         ' that every index lines up again after the deletions.
         For x = 0 To CheckedListBox2.Items.Count - 1
-            ' FileInfo.Length throws for a path that no longer exists, and nothing here catches
-            ' it.
+            ' A path that no longer exists counts as 0 bytes.
             Dim open As New FileInfo(CheckedListBox3.Items(x))
             Dim size As Double
             ' Bytes are converted to megabytes. For example, 1,572,864 / 1,048,576 = 1.5, which is
             ' shown as "1.5M".
-            size = open.Length / 1048576
+            size = If(open.Exists, open.Length, 0) / 1048576
             ' Format rounds to two decimals, and the result is converted back to Double before "M"
             ' is appended.
-            size = Format(size, ".##")
+            size = Format(size, "0.##")
             ' The first column shows a 1-based row number.
             ListView1.Items.Add(x + 1)
             ListView1.Items(x).SubItems.Add(CheckedListBox2.Items(x))

@@ -11,13 +11,12 @@ Partial Public Class Form3
         Do
             For i = 0 To ListView1.Items.Count - 1
                 If ListView1.Items(i).Checked = True Then
-                    ' Form1's lists are cleared by value, read from the local lists at i before
-                    ' those entries are removed, so these calls must come first. Remove by value
-                    ' drops the first equal entry, so with duplicate names the earlier copy goes.
-                    Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-                    Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
-                    CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-                    CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
+                    ' Form1's lists hold the same entries at the same indexes, so row i goes from
+                    ' all four, even where two tracks share a name.
+                    Form1.CheckedListBox2.Items.RemoveAt(i)
+                    Form1.CheckedListBox3.Items.RemoveAt(i)
+                    CheckedListBox2.Items.RemoveAt(i)
+                    CheckedListBox3.Items.RemoveAt(i)
                     ListView1.Items.RemoveAt(i)
                     ' The For bound was fixed on entry, so after RemoveAt the loop must restart
                     ' rather than continue.
@@ -38,9 +37,9 @@ Partial Public Class Form3
             fi1 = New System.IO.FileInfo(CheckedListBox3.Items(i))
             ' Size in megabytes, e.g. 3670016 bytes / 1024 / 1024 = 3.5. Format gives at most two
             ' decimals as text, and assigning back to a Double drops trailing zeros, so the row
-            ' shows "3.5M". Length throws if the file no longer exists.
-            m3 = fi1.Length / 1024.0 / 1024.0
-            m3 = Format(m3, ".##")
+            ' shows "3.5M". A file no longer on disk shows "0M".
+            m3 = If(fi1.Exists, fi1.Length, 0) / 1024.0 / 1024.0
+            m3 = Format(m3, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items(i).SubItems.Add(m3 & "M")
@@ -53,8 +52,9 @@ Partial Public Class Form3
 
 
     ''' <summary>
-    ''' Deletes the selected playlist's two files, "&lt;name&gt;2.txt" with display names and
-    ''' "&lt;name&gt;3.txt" with full paths, then loads the first remaining playlist.
+    ''' Deletes the selected playlist's files, "&lt;name&gt;2.txt" with display names,
+    ''' "&lt;name&gt;3.txt" with full paths and "&lt;name&gt;4.txt" with its position, then loads
+    ''' the first remaining playlist.
     ''' </summary>
     Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel2.Click
         Dim path As String
@@ -65,6 +65,9 @@ Partial Public Class Form3
         ' FileInfo.Delete does not throw when the file is already gone.
         fi.Delete()
         ggh = CheckedListBox1.SelectedItem & "3.txt"
+        fi = New System.IO.FileInfo(path & ggh)
+        fi.Delete()
+        ggh = CheckedListBox1.SelectedItem & "4.txt"
         fi = New System.IO.FileInfo(path & ggh)
         fi.Delete()
         CheckedListBox1.Items.Remove(CheckedListBox1.SelectedItem)
@@ -133,14 +136,14 @@ Partial Public Class Form3
                     tr = New System.IO.FileInfo(CheckedListBox3.Items(f))
                     If tr.Exists = False Then
 
-                        Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(f))
-                        Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(f))
-                        CheckedListBox2.Items.Remove(CheckedListBox2.Items(f))
-                        CheckedListBox3.Items.Remove(CheckedListBox3.Items(f))
+                        Form1.CheckedListBox2.Items.RemoveAt(f)
+                        Form1.CheckedListBox3.Items.RemoveAt(f)
+                        CheckedListBox2.Items.RemoveAt(f)
+                        CheckedListBox3.Items.RemoveAt(f)
                         ' The combo boxes were filled from the same file in the same order, so
                         ' index f still names the same track there.
-                        Form1.ToolStripComboBox1.Items.Remove(Form1.ToolStripComboBox1.Items(f))
-                        ComboBox1.Items.Remove(ComboBox1.Items(f))
+                        Form1.ToolStripComboBox1.Items.RemoveAt(f)
+                        ComboBox1.Items.RemoveAt(f)
 
                         Exit For
                     End If
@@ -151,8 +154,8 @@ Partial Public Class Form3
             '存到listview
             For i = 0 To CheckedListBox2.Items.Count - 1
                 fi1 = New System.IO.FileInfo(CheckedListBox3.Items(i))
-                sizevalue = fi1.Length / 1024.0 / 1024.0
-                sizevalue = Format(sizevalue, ".##")
+                sizevalue = If(fi1.Exists, fi1.Length, 0) / 1024.0 / 1024.0
+                sizevalue = Format(sizevalue, "0.##")
                 ListView1.Items.Add(i + 1)
                 ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
                 ListView1.Items(i).SubItems.Add(sizevalue & "M")
@@ -192,19 +195,19 @@ Partial Public Class Form3
 
     Private Sub 删除文件ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem1.Click
         Dim index2 As Integer
-        ' Only the first selected row counts. Its index matches CheckedListBox3 because the rows
-        ' are built in list order.
+        ' Only the first selected row counts, and with none selected nothing happens. Its index
+        ' matches CheckedListBox3 because the rows are built in list order.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         index2 = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         Dim fi1 As System.IO.FileInfo
         fi1 = New System.IO.FileInfo(CheckedListBox3.Items(index2))
         ' This deletes the audio file from disk, not just the playlist entry.
         fi1.Delete()
-        ' Removed by value before the local lists change, for the same reason as in the
-        ' checked-row removal.
-        Form1.CheckedListBox2.Items.Remove(CheckedListBox2.Items(index2))
-        Form1.CheckedListBox3.Items.Remove(CheckedListBox3.Items(index2))
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(index2))
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(index2))
+        ' Removed at the same index from all four lists, as in the checked-row removal.
+        Form1.CheckedListBox2.Items.RemoveAt(index2)
+        Form1.CheckedListBox3.Items.RemoveAt(index2)
+        CheckedListBox2.Items.RemoveAt(index2)
+        CheckedListBox3.Items.RemoveAt(index2)
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.Items.Clear()
@@ -214,8 +217,8 @@ Partial Public Class Form3
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m3 = fi.Length / 1024.0 / 1024.0
-            m3 = Format(m3, ".##")
+            m3 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            m3 = Format(m3, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items(i).SubItems.Add(m3 & "M")
@@ -298,8 +301,8 @@ Partial Public Class Form3
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m1 = fi.Length / 1024.0 / 1024.0
-            m1 = Format(m1, ".##")
+            m1 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            m1 = Format(m1, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items(i).SubItems.Add(m1 & "M")
@@ -344,8 +347,8 @@ Partial Public Class Form3
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m1 = fi.Length / 1024.0 / 1024.0
-            m1 = Format(m1, ".##")
+            m1 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            m1 = Format(m1, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items(i).SubItems.Add(m1 & "M")

@@ -33,9 +33,9 @@ Partial Public Class Form3
         For i = 0 To CheckedListBox2.Items.Count - 1
             fl = New FileInfo(CheckedListBox3.Items(i))
             ' Bytes to megabytes. For example, 3,500,000 / 1024 / 1024 ≈ 3.3379, which
-            ' Format(".##") rounds to 3.34 and shows as "3.34M".
-            length = fl.Length / 1024 / 1024
-            length = Format(length, ".##")
+            ' Format("0.##") rounds to 3.34 and shows as "3.34M"; an empty file shows "0M".
+            length = If(fl.Exists, fl.Length, 0) / 1024 / 1024
+            length = Format(length, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items.Item(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items.Item(i).SubItems.Add(length & "M")
@@ -172,13 +172,14 @@ Partial Public Class Form3
 
     Private Sub ToolStripSplitButton4_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton4.ButtonClick
         Dim mygh As Integer
-        ' This needs a selected row. Its index is removed from all four parallel lists, and then
-        ' every view is rebuilt.
+        ' With no row selected nothing happens. The row's index is removed from all four
+        ' parallel lists, and then every view is rebuilt.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         mygh = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(mygh))
-        Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(mygh))
-        Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(mygh))
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(mygh))
+        CheckedListBox3.Items.RemoveAt(mygh)
+        Form1.CheckedListBox3.Items.RemoveAt(mygh)
+        Form1.CheckedListBox2.Items.RemoveAt(mygh)
+        CheckedListBox2.Items.RemoveAt(mygh)
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.Items.Clear()
@@ -189,8 +190,8 @@ Partial Public Class Form3
         Dim length As Double
         For i = 0 To CheckedListBox2.Items.Count - 1
             fr = New FileInfo(CheckedListBox3.Items(i))
-            length = fr.Length / 1024 / 1024
-            length = Format(length, ".##")
+            length = If(fr.Exists, fr.Length, 0) / 1024 / 1024
+            length = Format(length, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items.Item(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items.Item(i).SubItems.Add(length & "M")
@@ -203,13 +204,14 @@ Partial Public Class Form3
 
     Private Sub 从列表移除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 从列表移除ToolStripMenuItem.Click
         Dim mygh As Integer
-        ' This needs a selected row. The same index is removed from all four lists, and then the
-        ' views are rebuilt.
+        ' With no row selected nothing happens. The same index is removed from all four lists,
+        ' and then the views are rebuilt.
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         mygh = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(mygh))
-        Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(mygh))
-        Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(mygh))
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(mygh))
+        CheckedListBox3.Items.RemoveAt(mygh)
+        Form1.CheckedListBox3.Items.RemoveAt(mygh)
+        Form1.CheckedListBox2.Items.RemoveAt(mygh)
+        CheckedListBox2.Items.RemoveAt(mygh)
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.Items.Clear()
@@ -220,8 +222,8 @@ Partial Public Class Form3
         Dim length As Double
         For i = 0 To CheckedListBox2.Items.Count - 1
             fr = New FileInfo(CheckedListBox3.Items(i))
-            length = fr.Length / 1024 / 1024
-            length = Format(length, ".##")
+            length = If(fr.Exists, fr.Length, 0) / 1024 / 1024
+            length = Format(length, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items.Item(i).SubItems.Add(CheckedListBox2.Items(i))
             ListView1.Items.Item(i).SubItems.Add(length & "M")
@@ -234,15 +236,16 @@ Partial Public Class Form3
 
     Private Sub 删除文件ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem2.Click
         Dim i As Integer, fl As FileInfo
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         i = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
         ' The file is deleted before any entry is removed. If Delete throws, the lists stay as
         ' they were.
         fl = New FileInfo(CheckedListBox3.Items(i))
         fl.Delete()
-        CheckedListBox2.Items.Remove(CheckedListBox2.Items(i))
-        CheckedListBox3.Items.Remove(CheckedListBox3.Items(i))
-        Form1.CheckedListBox2.Items.Remove(Form1.CheckedListBox2.Items(i))
-        Form1.CheckedListBox3.Items.Remove(Form1.CheckedListBox3.Items(i))
+        CheckedListBox2.Items.RemoveAt(i)
+        CheckedListBox3.Items.RemoveAt(i)
+        Form1.CheckedListBox2.Items.RemoveAt(i)
+        Form1.CheckedListBox3.Items.RemoveAt(i)
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.Items.Clear()
@@ -252,8 +255,8 @@ Partial Public Class Form3
         Dim length As Double
         For y = 0 To CheckedListBox2.Items.Count - 1
             f = New FileInfo(CheckedListBox3.Items(y))
-            length = f.Length / 1024 / 1024
-            length = Format(length, ".##")
+            length = If(f.Exists, f.Length, 0) / 1024 / 1024
+            length = Format(length, "0.##")
             ListView1.Items.Add(y + 1)
             ListView1.Items.Item(y).SubItems.Add(CheckedListBox2.Items(y))
             ListView1.Items.Item(y).SubItems.Add(length & "M")

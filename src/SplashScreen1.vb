@@ -22,5 +22,6 @@ Public NotInheritable Class SplashScreen1
         g.DrawLine(mp, 0, 0, 0, Me.Height)
         g.DrawLine(mp, Me.Width, 0, Me.Width, Me.Height)
         g.DrawLine(mp, 0, Me.Height, Me.Width, Me.Height)
+        g.Dispose()
     End Sub
 End Class

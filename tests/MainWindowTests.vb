@@ -124,6 +124,19 @@ Public Class MainWindowTests
             End Sub)
     End Sub
 
+    ' The tray's 歌名 items, which stay enabled, on an empty list with no track picked.
+    <Fact>
+    Public Sub StepsOnAnEmptyListDoNothing()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.Start()
+                main.歌名ToolStripMenuItem.PerformClick()
+                main.歌名ToolStripMenuItem1.PerformClick()
+                Assert.Equal("", main.AxWindowsMediaPlayer1.URL)
+                Assert.Equal("0", main.Label3.Text)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub StepsStopAtTheEndsAndTimer9StepsToCheckedTracksOnly()
         TestApp.Run(
@@ -301,6 +314,26 @@ Public Class MainWindowTests
                 TestApp.Raise(main.Label19, "OnMouseLeave")
                 Assert.True(main.Timer1.Enabled)
                 Assert.DoesNotContain("星期", main.Label19.Text)
+            End Sub)
+    End Sub
+
+    ' A shorter long title after the scroll counter has passed its length, and a name too long for
+    ' the tray's tip, which takes 63 characters.
+    <Fact>
+    Public Sub LongTitlesScrollAndFitTheTrayTip()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.StartWithList(folder, 5, "abcdefghijklmnopqrstuvwx", "ABCDEFGHIJKLMNOP", StrDup(60, "长"))
+                main.ToolStripButton17.PerformClick()
+                TestApp.Pump(300)
+                TestApp.Tick(main.Timer4, 20)
+                main.ToolStripButton17.PerformClick()
+                TestApp.Tick(main.Timer4)
+                Assert.Equal("EFGHIJKLMNOP", main.ToolStripLabel2.Text)
+                main.ToolStripComboBox1.SelectedIndex = 2
+                main.ToolStripButton21.PerformClick()
+                TestApp.Tick(main.Timer2)
+                Assert.Equal("正在播放：" & StrDup(58, "长"), main.NotifyIcon1.Text)
             End Sub)
     End Sub
 

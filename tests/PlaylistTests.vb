@@ -50,6 +50,8 @@ Public Class PlaylistTests
                 main.ToolStripComboBox1.SelectedIndex = 0
                 TestApp.Pump(300)
                 main.ToolStripComboBox1.SelectedIndex = 1
+                ' The row that was playing loses its colour at once, before Timer1 ticks.
+                Assert.Equal(Color.LightGreen, f.ListView1.Items(0).BackColor)
                 TestApp.Pump(300)
                 Assert.Equal(2, starts)
                 Assert.EndsWith("b.wav", main.AxWindowsMediaPlayer1.URL)
@@ -94,12 +96,54 @@ Public Class PlaylistTests
             End Sub)
     End Sub
 
+    ' Files deleted from disk while listed: each way of showing the list, and the rebuild after
+    ' 删除, show them as 0 MB.
+    <Fact>
+    Public Sub FilesGoneFromDiskShowAsNothing()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.StartWithList(folder, 1, "a", "b", "c")
+                File.Delete(main.CheckedListBox3.Items(1))
+                File.Delete(main.CheckedListBox3.Items(2))
+                For Each show As ToolStripItem In {main.ToolStripButton19, main.显示列表ToolStripMenuItem, main.显示列表ToolStripMenuItem1}
+                    main.关闭列表ToolStripMenuItem1.PerformClick()
+                    show.PerformClick()
+                    Assert.Equal({"0.01M", "0M", "0M"}, My.Forms.Form3.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(2).Text))
+                Next
+                Dim f = My.Forms.Form3
+                f.ListView1.Items(0).Checked = True
+                f.删除ToolStripMenuItem1.PerformClick()
+                Assert.Equal({"b", "c"}, Items(main.CheckedListBox2))
+                Assert.Equal({"0M", "0M"}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(2).Text))
+            End Sub)
+    End Sub
+
+    ' The playing track's index is left past the end of the list by a removal; the list opens
+    ' again without a highlighted row.
+    <Fact>
+    Public Sub ReopeningAfterARemovalPastThePlayingRow()
+        TestApp.Run(
+            Sub(folder)
+                Dim main = TestApp.StartWithList(folder, 5, "a", "b", "c")
+                main.ToolStripComboBox1.SelectedIndex = 2
+                main.ToolStripButton19.PerformClick()
+                My.Forms.Form3.ListView1.Items(0).Selected = True
+                My.Forms.Form3.ToolStripSplitButton4.PerformButtonClick()
+                For Each show As ToolStripItem In {main.ToolStripButton19, main.显示列表ToolStripMenuItem, main.显示列表ToolStripMenuItem1}
+                    main.关闭列表ToolStripMenuItem1.PerformClick()
+                    show.PerformClick()
+                    Assert.Equal(2, My.Forms.Form3.ListView1.Items.Count)
+                Next
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub AddFilesAndAFolder()
         TestApp.Run(
             Sub(folder)
                 Dim f = Show(folder)
-                TestApp.Answer("""" & Track(folder, "a.wav") & """ """ & Track(folder, "b.wav") & """")
+                File.Create(Path.Combine(folder, "z.wav")).Close()
+                TestApp.Answer("""" & Track(folder, "a.wav") & """ """ & Track(folder, "b.wav") & """ """ & Path.Combine(folder, "z.wav") & """")
                 f.ToolStripSplitButton3.PerformButtonClick()
                 TestApp.Answer(Track(folder, "c.wav"))
                 f.文件ToolStripMenuItem1.PerformClick()
@@ -111,13 +155,15 @@ Public Class PlaylistTests
                 f.文件ToolStripMenuItem.PerformClick()
                 TestApp.Answer(Track(folder, "d.wav"))
                 f.添加ToolStripMenuItem.PerformClick()
-                Dim names = {"a.wav", "b.wav", "c.wav", "e.mp3", "f.wma", "d.wav"}
+                Dim names = {"a.wav", "b.wav", "z.wav", "c.wav", "e.mp3", "f.wma", "d.wav"}
                 Assert.Equal(names, Items(f.CheckedListBox2))
                 Assert.Equal(names, Items(My.Forms.Form1.CheckedListBox2))
                 Assert.Equal(names, f.ComboBox1.Items.Cast(Of String)())
                 Assert.Equal(names, My.Forms.Form1.ToolStripComboBox1.Items.Cast(Of String)())
                 Assert.Equal(names, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text))
-                Assert.True(File.Exists(My.Forms.Form1.CheckedListBox3.Items(4)))
+                Assert.True(File.Exists(My.Forms.Form1.CheckedListBox3.Items(5)))
+                ' An empty file is 0 MB.
+                Assert.Equal("0M", f.ListView1.Items(2).SubItems(2).Text)
             End Sub)
     End Sub
 
@@ -152,6 +198,13 @@ Public Class PlaylistTests
         TestApp.Run(
             Sub(folder)
                 Dim f = Open(folder, {"默认"}, "a.wav", "b.wav", "c.wav", "d.wav", "e.wav")
+                ' With no row selected, the row actions do nothing.
+                f.ToolStripSplitButton4.PerformButtonClick()
+                For Each item In {f.从列表移除ToolStripMenuItem, f.从列表删除ToolStripMenuItem, f.删除文件ToolStripMenuItem, f.删除文件ToolStripMenuItem1, f.删除文件ToolStripMenuItem2, f.转存ToolStripMenuItem, f.复制ToolStripMenuItem, f.重命名ToolStripMenuItem1}
+                    item.PerformClick()
+                Next
+                Assert.Equal(5, f.ListView1.Items.Count)
+                Assert.True(File.Exists(Path.Combine(folder, "m", "a.wav")))
                 f.ListView1.Items(0).Selected = True
                 f.ToolStripSplitButton4.PerformButtonClick()
                 Assert.Equal({"b.wav", "c.wav", "d.wav", "e.wav"}, Items(f.CheckedListBox2))
@@ -162,6 +215,12 @@ Public Class PlaylistTests
                 TestApp.Answer(Path.Combine(folder, "copy.wav"))
                 f.转存ToolStripMenuItem.PerformClick()
                 Assert.True(File.Exists(Path.Combine(folder, "copy.wav")))
+                ' Saved again onto that copy, with the replace question answered yes.
+                File.WriteAllText(Path.Combine(folder, "copy.wav"), "old")
+                TestApp.Answer(Path.Combine(folder, "copy.wav"))
+                TestApp.Answer("")
+                f.转存ToolStripMenuItem.PerformClick()
+                Assert.Equal(New FileInfo(Track(folder, "c.wav")).Length, New FileInfo(Path.Combine(folder, "copy.wav")).Length)
                 f.ListView1.Items(1).Selected = True
                 f.复制ToolStripMenuItem.PerformClick()
                 Assert.Equal("d.wav", Clipboard.GetText())
@@ -196,6 +255,19 @@ Public Class PlaylistTests
                     Assert.Equal({Track(folder, "c.wav"), Track(folder, "e.wav")}, Items(box))
                 Next
                 Assert.Equal({"1", "2"}, f.ListView1.Items.Cast(Of ListViewItem)().Select(Function(r) r.Text))
+                ' A second c.wav from another folder, its file deleted from the last row.
+                Dim other = TestApp.Wav(Path.Combine(folder, "n", "c.wav"), 1)
+                TestApp.Answer(other)
+                f.ToolStripSplitButton3.PerformButtonClick()
+                f.ListView1.Items(2).Selected = True
+                f.删除文件ToolStripMenuItem.PerformClick()
+                Assert.False(File.Exists(other))
+                For Each box In {f.CheckedListBox2, main.CheckedListBox2}
+                    Assert.Equal({"c.wav", "e.wav"}, Items(box))
+                Next
+                For Each box In {f.CheckedListBox3, main.CheckedListBox3}
+                    Assert.Equal({Track(folder, "c.wav"), Track(folder, "e.wav")}, Items(box))
+                Next
             End Sub)
     End Sub
 
@@ -245,15 +317,15 @@ Public Class PlaylistTests
     End Sub
 
     <Fact>
-    Public Sub DeletingAListReloadsTheFirstAndDropsAMissingFile()
+    Public Sub DeletingAListReloadsTheFirstAndDropsMissingFiles()
         TestApp.Run(
             Sub(folder)
                 Dim f = Open(folder, {"L0", "L1", "L2"}, "a.wav")
                 Dim main = My.Forms.Form1
                 File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L12.txt"), {"gone.wav"})
                 File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L13.txt"), {folder & "/gone.wav"})
-                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L22.txt"), {"gone.wav", "c.wav"})
-                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L23.txt"), {folder & "/gone.wav", Track(folder, "c.wav")})
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L22.txt"), {"gone.wav", "c.wav", "gone2.wav"})
+                File.WriteAllLines(Path.Combine(folder, "JBXXHLB", "L23.txt"), {folder & "/gone.wav", Track(folder, "c.wav"), folder & "/gone2.wav"})
                 f.ToolStripStatusLabel2.PerformClick()
                 Assert.False(File.Exists(Path.Combine(folder, "JBXXHLB", "L02.txt")))
                 Assert.Equal({"L1", "L2"}, Items(main.CheckedListBox1))
@@ -265,6 +337,11 @@ Public Class PlaylistTests
                 Assert.Equal({"c.wav"}, Items(main.CheckedListBox2))
                 Assert.Equal({Track(folder, "c.wav")}, Items(main.CheckedListBox3))
                 Assert.Equal("c.wav", f.ListView1.Items(0).SubItems(1).Text)
+                ' Each deleted list took its position file along, so its name can be taken again.
+                TestApp.Answer("L1")
+                f.重命名ToolStripMenuItem.PerformClick()
+                Assert.Equal({"L1"}, Items(main.CheckedListBox1))
+                Assert.Equal({"0"}, Lines(folder, "L14.txt"))
             End Sub)
     End Sub
 
@@ -280,6 +357,12 @@ Public Class PlaylistTests
                 Assert.Equal(0, My.Forms.Form1.CheckedListBox1.SelectedIndex)
                 Assert.Equal({"a.wav"}, Lines(folder, "X2.txt"))
                 Assert.False(File.Exists(Path.Combine(folder, "JBXXHLB", "L04.txt")))
+                ' A list just made has no files yet to take the new name.
+                TestApp.Answer("新")
+                f.ToolStripButton1.PerformClick()
+                TestApp.Answer("Y")
+                f.重命名ToolStripMenuItem.PerformClick()
+                Assert.Equal({"X", "L1", "L2", "L3", "Y"}, Items(My.Forms.Form1.CheckedListBox1))
             End Sub)
     End Sub
 
@@ -300,6 +383,12 @@ Public Class PlaylistTests
                 f.ToolStripMenuItem3.PerformClick()
                 Assert.Equal({"b.wav", "a.wav", "c.wav"}, Lines(folder, "L12.txt"))
                 Assert.Equal({Track(folder, "b.wav"), Track(folder, "a.wav"), Track(folder, "c.wav")}, Lines(folder, "L13.txt"))
+                ' Removing a row redraws the rows unticked while the names keep their ticks: the
+                ' paths go by the same ticks as the names.
+                f.ListView1.Items(1).Selected = True
+                f.ToolStripSplitButton4.PerformButtonClick()
+                f.ToolStripMenuItem3.PerformClick()
+                Assert.Equal(Lines(folder, "L12.txt").Length, Lines(folder, "L13.txt").Length)
             End Sub)
     End Sub
 
