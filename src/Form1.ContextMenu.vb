@@ -240,11 +240,11 @@ Partial Public Class Form1
                 Dim t As Integer
                 If Timer9.Enabled = True Then
                     ' With Timer9 running, previous walks backward to the nearest checked entry.
-                    ' CheckState 1 is Checked. If no checked entry remains at or before i, Timer9
+                    ' If no checked entry remains at or before i, Timer9
                     ' is turned off and the loop stops on the index it reached.
                     i = Me.Label3.Text - 1
                     For i = i To 0 Step -1
-                        If CheckedListBox2.GetItemCheckState(i) = 1 Then
+                        If CheckedListBox2.GetItemCheckState(i) = CheckState.Checked Then
                             Me.CheckedListBox2.SelectedIndex = i
                             Exit For
                         End If
@@ -252,7 +252,7 @@ Partial Public Class Form1
                         ' t is declared once per click and only ever grows, so after it first
                         ' exceeds zero this scan no longer ends the loop.
                         For j As Integer = i To 0 Step -1
-                            If CheckedListBox2.GetItemCheckState(j) = 1 Then
+                            If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                                 t = t + 1
                             End If
                         Next
@@ -317,13 +317,13 @@ Partial Public Class Form1
                     ' writes the new index back here.
                     i = Me.Label3.Text + 1
                     For i = i To CheckedListBox2.Items.Count - 1
-                        If CheckedListBox2.GetItemCheckState(i) = 1 Then
+                        If CheckedListBox2.GetItemCheckState(i) = CheckState.Checked Then
                             Me.CheckedListBox2.SelectedIndex = i
                             Exit For
                         End If
 
                         For j As Integer = i To CheckedListBox2.Items.Count - 1
-                            If CheckedListBox2.GetItemCheckState(j) = 1 Then
+                            If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then
                                 t = t + 1
                             End If
                         Next
@@ -407,9 +407,9 @@ Partial Public Class Form1
         ' always moves to the very next index.
         Timer9.Enabled = False
         Try
-            ' A playState of 1 means stopped. The tick acts only once the current track has ended
+            ' The tick acts only once the current track has ended
             ' or been stopped. Timer2 may have switched itself off, so it is started again here.
-            If AxWindowsMediaPlayer1.playState = 1 Then
+            If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
                 Timer2.Enabled = True
                 If Me.RadioButton5.Checked = True Then
                     ' RadioButton1 is single-track repeat, RadioButton2 is list play and

@@ -271,9 +271,9 @@ Partial Public Class Form1
         Next
 
 
-        ' A value of 3 is wmppsPlaying. The highlight only applies when playing from the list,
+        ' The highlight only applies when playing from the list,
         ' where Label3 holds the current 0-based index as text, while it is still in the list.
-        If Me.AxWindowsMediaPlayer1.playState = 3 And Me.RadioButton5.Checked = True And Me.Label3.Text < Me.CheckedListBox2.Items.Count Then
+        If Me.AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying And Me.RadioButton5.Checked = True And Me.Label3.Text < Me.CheckedListBox2.Items.Count Then
             Dim row As Integer
             row = Me.Label3.Text
             Form3.ListView1.Items.Item(row).BackColor = Color.LightBlue
@@ -563,22 +563,21 @@ Partial Public Class Form1
         ' The clock timer is paused so it does not overwrite the date while the pointer is over
         ' the label.
         Me.Timer1.Enabled = False
-        ' DayOfWeek counts Sunday as 0 through Saturday as 6. That is why Case 0 maps to 星期日.
         Select Case Now.DayOfWeek()
-            Case 1
+            Case DayOfWeek.Monday
                 Me.Label19.Text = Now.Date & " 星期－"
-            Case 2
+            Case DayOfWeek.Tuesday
                 Me.Label19.Text = Now.Date & " 星期二"
-            Case 3
+            Case DayOfWeek.Wednesday
 
                 Me.Label19.Text = Now.Date & " 星期三"
-            Case 4
+            Case DayOfWeek.Thursday
                 Me.Label19.Text = Now.Date & " 星期四"
-            Case 5
+            Case DayOfWeek.Friday
                 Me.Label19.Text = Now.Date & " 星期五"
-            Case 6
+            Case DayOfWeek.Saturday
                 Me.Label19.Text = Now.Date & " 星期六"
-            Case 0
+            Case DayOfWeek.Sunday
                 Me.Label19.Text = Now.Date & " 星期日"
         End Select
 

@@ -189,11 +189,11 @@ Partial Public Class Form1
   Private Sub 迷你模式ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 迷你模式ToolStripMenuItem.Click
     NotifyIcon1.Visible = True
     Try
-      If AxWindowsMediaPlayer1.playState = 3 Then
+      If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
         ' NotifyIcon.Text longer than 63 characters throws. The Try swallows that and any failure
         ' reading currentMedia, leaving the old tooltip text.
         NotifyIcon1.Text = "正在播放：" & AxWindowsMediaPlayer1.currentMedia.name
-      ElseIf AxWindowsMediaPlayer1.playState = 2 Then
+      ElseIf AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
         NotifyIcon1.Text = "暂停：" & AxWindowsMediaPlayer1.currentMedia.name
       End If
     Catch ex As Exception
@@ -216,9 +216,9 @@ Partial Public Class Form1
     End If
     ToolStripDropDownButton1.Visible = True
     ToolStripButton3.Visible = False
-    ' playState 3 is Playing, so the pause button shows and play hides. Any other state shows
+    ' While playing, the pause button shows and play hides. Any other state shows
     ' play.
-    If AxWindowsMediaPlayer1.playState = 3 Then
+    If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
       ToolStripButton7.Visible = False
       ToolStripButton8.Visible = True
     Else
@@ -249,7 +249,7 @@ Partial Public Class Form1
     ToolStrip5.Visible = True
     ToolStripLabel2.Size = New Size(178, 22)
     ToolStripButton3.Visible = True
-    If AxWindowsMediaPlayer1.playState = 3 Then
+    If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
       ToolStripButton15.Visible = False
       ToolStripButton16.Visible = True
     Else
@@ -281,9 +281,9 @@ Partial Public Class Form1
     Catch ex As Exception
     End Try
     Try
-      ' This tick changes buttons only while stopped (playState 1). During playback Timer2 does
+      ' This tick changes buttons only while stopped. During playback Timer2 does
       ' the same work, and this block must stay in step with the one there.
-      If AxWindowsMediaPlayer1.playState = 1 Then
+      If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
         ToolStripButton12.Enabled = False
         If RadioButton5.Checked = True Then
           ToolStripButton18.Enabled = True
@@ -358,7 +358,7 @@ Partial Public Class Form1
       TrackBar3.Value = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition '当前播放的进度
       Label18.Text = AxWindowsMediaPlayer1.currentMedia.durationString '显示刚才在播放器选择的文件的时长
 
-      If AxWindowsMediaPlayer1.playState = 1 Then
+      If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsStopped Then
         Label17.Text = "00:00"
         ' Timer2 switches itself off once playback stops, unless Timer3 or Timer9 is running.
         If Timer3.Enabled = False And Timer9.Enabled = False Then
@@ -475,16 +475,16 @@ Partial Public Class Form1
     ' This sits outside the Try, so the tray text updates even when the progress code above
     ' failed. NotifyIcon.Text takes at most 63 characters, so a long name is cut there.
     If NotifyIcon1.Visible = True Then
-      If AxWindowsMediaPlayer1.playState = 3 Then
+      If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
         NotifyIcon1.Text = Mid("正在播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), 1, 63)
-      ElseIf AxWindowsMediaPlayer1.playState = 2 Then
+      ElseIf AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPaused Then
         NotifyIcon1.Text = Mid("暂停播放：" & System.IO.Path.GetFileNameWithoutExtension(AxWindowsMediaPlayer1.URL), 1, 63)
       End If
     End If
   End Sub
 
   Private Sub AxWindowsMediaPlayer1_PlayStateChange(sender As Object, e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange
-    If AxWindowsMediaPlayer1.playState = 3 Then
+    If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
       ' ToolStrip2.Visible acts as the mode flag: visible means normal mode with buttons 15/16,
       ' hidden means mini mode with buttons 7/8.
       If ToolStrip2.Visible = True Then
