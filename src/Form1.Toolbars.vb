@@ -37,13 +37,13 @@ Partial Public Class Form1
             Try
                 If Timer9.Enabled Then
                     ' Scans downward from the entry before the current one, and the first ticked
-                    ' entry jumps to label 1 with w at its index. With Label3 at "0" the body
+                    ' entry ends the scan with w at its index. With Label3 at "0" the body
                     ' never runs and w ends at -1, so Items(-1) throws, the Catch swallows it and
                     ' nothing new plays.
                     For w = Label3.Text - 1 To 0 Step -1
                         If CheckedListBox2.GetItemCheckState(w) = CheckState.Checked Then
                             CheckedListBox2.SelectedIndex = w
-                            GoTo 1
+                            Exit For
                         End If
                         ' t counts ticked entries from w down to 0 and carries over between
                         ' iterations. It stays 0 only when nothing at or below w is ticked; then
@@ -53,10 +53,9 @@ Partial Public Class Form1
                         Next
                         If t <= 0 Then
                             Timer9.Enabled = False
-                            GoTo 1
+                            Exit For
                         End If
                     Next
-1:
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(w)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = w
@@ -156,7 +155,7 @@ Partial Public Class Form1
                     For w = Label3.Text + 1 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(w) = CheckState.Checked Then
                             CheckedListBox2.SelectedIndex = w
-                            GoTo 1
+                            Exit For
                         End If
                         ' Counts ticked entries from w to the end. Zero means none remain ahead,
                         ' which ends the scan and turns Timer9 off.
@@ -165,10 +164,9 @@ Partial Public Class Form1
                         Next
                         If t <= 0 Then
                             Timer9.Enabled = False
-                            GoTo 1
+                            Exit For
                         End If
                     Next
-1:
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(w)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = w
@@ -421,17 +419,16 @@ Partial Public Class Form1
                     For w = Label3.Text - 1 To 0 Step -1
                         If CheckedListBox2.GetItemCheckState(w) = CheckState.Checked Then
                             CheckedListBox2.SelectedIndex = w
-                            GoTo 1
+                            Exit For
                         End If
                         For j = w To 0 Step -1
                             If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then t = t + 1
                         Next
                         If t <= 0 Then
                             Timer9.Enabled = False
-                            GoTo 1
+                            Exit For
                         End If
                     Next
-1:
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(w)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = w
@@ -531,17 +528,16 @@ Partial Public Class Form1
                     For w = Label3.Text + 1 To CheckedListBox2.Items.Count - 1 Step 1
                         If CheckedListBox2.GetItemCheckState(w) = CheckState.Checked Then
                             CheckedListBox2.SelectedIndex = w
-                            GoTo 1
+                            Exit For
                         End If
                         For j = w To CheckedListBox2.Items.Count - 1 Step 1
                             If CheckedListBox2.GetItemCheckState(j) = CheckState.Checked Then t = t + 1
                         Next
                         If t <= 0 Then
                             Timer9.Enabled = False
-                            GoTo 1
+                            Exit For
                         End If
                     Next
-1:
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(w)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = w
