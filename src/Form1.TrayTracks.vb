@@ -133,7 +133,7 @@ Partial Public Class Form1
             sizeMB = Format(sizeMB, "0.##")
             Form3.ListView1.Items.Add(CStr(i + 1))
             Form3.ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
-            Form3.ListView1.Items(i).SubItems.Add(CStr(sizeMB) & "M")
+            Form3.ListView1.Items(i).SubItems.Add(sizeMB & "M")
         Next
         If RadioButton6.Checked = True Then
             Form3.RadioButton3.Checked = True
@@ -168,7 +168,7 @@ Partial Public Class Form1
             ' is moved so the cursor stays at mouse_offset from its top-left corner; either the
             ' left or the right button drags.
             Dim point_new As Point = sender.findform.MousePosition
-            point_new.Offset(0 - Me.mouse_offset.X, 0 - Me.mouse_offset.Y)
+            point_new.Offset(-Me.mouse_offset.X, -Me.mouse_offset.Y)
             sender.findform.Location = point_new
 
         End If
@@ -212,7 +212,7 @@ Partial Public Class Form1
         If OpenFileDialog1.ShowDialog() = DialogResult.Cancel Then
             Exit Sub
         End If
-        AxWindowsMediaPlayer1.URL = CStr(OpenFileDialog1.FileName)
+        AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
         Timer2.Enabled = True
         If Form5.Visible = True Then
             Form5.Timer8.Enabled = True
@@ -260,7 +260,7 @@ Partial Public Class Form1
                     ' Label3.Text holds the playlist index of the current track as text and must
                     ' parse as a number. At index 0 the loop never runs, index ends at -1, the
                     ' Items lookup throws and the Catch leaves playback unchanged.
-                    Dim index As Integer = CDbl(Label3.Text) - 1
+                    Dim index As Integer = Label3.Text - 1
                     Dim checkedCount As Integer
                     ' Walks back from the track before Label3 to the nearest checked item. The
                     ' inner count asks whether any checked item remains at or below index; if none
@@ -292,9 +292,7 @@ Partial Public Class Form1
                 Else
                     ' Without Timer9, the step ignores check states and plays the previous item
                     ' directly.
-                    Dim index As Integer = CInt(Label3.Text)
-                    Dim prevIndex As Integer
-                    prevIndex = index - 1
+                    Dim prevIndex As Integer = CInt(Label3.Text) - 1
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(prevIndex)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = prevIndex
@@ -334,7 +332,7 @@ Partial Public Class Form1
             Try
 
                 If Timer9.Enabled = True Then
-                    Dim index As Integer = CDbl(Label3.Text) + 1
+                    Dim index As Integer = Label3.Text + 1
                     Dim checkedCount As Integer
                     ' Same as the backward walk, but forward to the end of the list. From the last
                     ' track, index equals Items.Count, the lookup throws and the Catch leaves
@@ -362,9 +360,7 @@ Partial Public Class Form1
                     CheckedListBox2.SelectedIndex = index
                     Label3.Text = index
                 Else
-                    Dim index As Integer = CInt(Label3.Text)
-                    Dim nextIndex As Integer
-                    nextIndex = index + 1
+                    Dim nextIndex As Integer = CInt(Label3.Text) + 1
                     AxWindowsMediaPlayer1.URL = CheckedListBox3.Items(nextIndex)
                     AxWindowsMediaPlayer1.Ctlcontrols.play()
                     CheckedListBox2.SelectedIndex = nextIndex

@@ -371,7 +371,6 @@ Partial Public Class Form1
         End If
       Else
         Dim i As Integer
-        i = Label2.Location.X
         ' Maps the playback position onto an X range of 154 to 308 for Label2. For example, at 60
         ' s of a 240 s track it gives 154 + Int(60 * 154 / 240) = 154 + 38 = 192.
         i = 154 + Int(TrackBar3.Value * 154 / TrackBar3.Maximum)

@@ -204,7 +204,7 @@ Partial Public Class Form3
                 ' Size in MB, kept to at most two decimals. For example, 3,670,016 bytes gives 3.5
                 ' and shows "3.5M".
                 Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
-                mb = Format((mb), "0.##")
+                mb = Format(mb, "0.##")
                 ListView1.Items.Add(q + 1)
                 ListView1.Items(q).SubItems.Add(CheckedListBox2.Items(q))
                 ListView1.Items(q).SubItems.Add(mb & "M")
@@ -317,7 +317,7 @@ Partial Public Class Form3
         For tt = 0 To CheckedListBox2.Items.Count - 1
             Dim file As New FileInfo(CheckedListBox3.Items(tt))
             Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
-            mb = Format((mb), "0.##")
+            mb = Format(mb, "0.##")
             ListView1.Items.Add(tt + 1)
             ListView1.Items(tt).SubItems.Add(CheckedListBox2.Items(tt))
             ListView1.Items(tt).SubItems.Add(mb & "M")
@@ -348,7 +348,7 @@ Partial Public Class Form3
         For p = 0 To CheckedListBox2.Items.Count - 1
             Dim file As New FileInfo(CheckedListBox3.Items(p))
             Dim mb = If(file.Exists, file.Length, 0) / 1024 / 1024
-            mb = Format((mb), "0.##")
+            mb = Format(mb, "0.##")
             ListView1.Items.Add(p + 1)
             ListView1.Items(p).SubItems.Add(CheckedListBox2.Items(p))
             ListView1.Items(p).SubItems.Add(mb & "M")

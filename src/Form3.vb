@@ -52,7 +52,6 @@ Partial Public Class Form3
     End Sub
 
     Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Label2.TextAlign = ContentAlignment.MiddleRight
         Label2.TextAlign = ContentAlignment.MiddleLeft
         ' An empty URL means no track is loaded, so the position shows 0.
         If Form1.AxWindowsMediaPlayer1.URL = "" Then
