@@ -31,18 +31,18 @@ Partial Public Class Form3
         ' The rows are rebuilt from CheckedListBox2/3, which share one index per track, so
         ' numbering runs 1..n again after removals.
         ListView1.Items.Clear()
-        Dim m3 As Double
+        Dim sizeMB As Double
         Dim fi1 As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi1 = New System.IO.FileInfo(CheckedListBox3.Items(i))
             ' Size in megabytes, e.g. 3670016 bytes / 1024 / 1024 = 3.5. Format gives at most two
             ' decimals as text, and assigning back to a Double drops trailing zeros, so the row
             ' shows "3.5M". A file no longer on disk shows "0M".
-            m3 = If(fi1.Exists, fi1.Length, 0) / 1024.0 / 1024.0
-            m3 = Format(m3, "0.##")
+            sizeMB = If(fi1.Exists, fi1.Length, 0) / 1024.0 / 1024.0
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
-            ListView1.Items(i).SubItems.Add(m3 & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items(i))
         Next
@@ -59,16 +59,16 @@ Partial Public Class Form3
     Private Sub ToolStripStatusLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabel2.Click
         Dim path As String
         path = Form1.ListBox1.Items(0) & "\JBXXHLB\" '定义路径  
-        ggh = CheckedListBox1.SelectedItem & "2.txt"
+        listFile = CheckedListBox1.SelectedItem & "2.txt"
         Dim fi As System.IO.FileInfo
-        fi = New System.IO.FileInfo(path & ggh)
+        fi = New System.IO.FileInfo(path & listFile)
         ' FileInfo.Delete does not throw when the file is already gone.
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "3.txt"
-        fi = New System.IO.FileInfo(path & ggh)
+        listFile = CheckedListBox1.SelectedItem & "3.txt"
+        fi = New System.IO.FileInfo(path & listFile)
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "4.txt"
-        fi = New System.IO.FileInfo(path & ggh)
+        listFile = CheckedListBox1.SelectedItem & "4.txt"
+        fi = New System.IO.FileInfo(path & listFile)
         fi.Delete()
         CheckedListBox1.Items.Remove(CheckedListBox1.SelectedItem)
         Form1.CheckedListBox1.Items.Remove(Form1.CheckedListBox1.SelectedItem)
@@ -81,10 +81,10 @@ Partial Public Class Form3
         ComboBox1.Items.Clear()
         ' With no playlist left, every list stays empty.
         If CheckedListBox1.Items.Count > 0 Then
-            ggh = CheckedListBox1.Items(0) & "2.txt"
+            listFile = CheckedListBox1.Items(0) & "2.txt"
             Form1.ToolStripComboBox1.BeginUpdate()
             ComboBox1.BeginUpdate()
-            Using reader As New System.IO.StreamReader(path & ggh)
+            Using reader As New System.IO.StreamReader(path & listFile)
                 Dim rowData As String '临时字符串
                 Do
                     rowData = reader.ReadLine '读文本到字符串
@@ -109,8 +109,8 @@ Partial Public Class Form3
             End If
 
 
-            ggh = CheckedListBox1.Items(0) & "3.txt"
-            Using reader As New System.IO.StreamReader(path & ggh)
+            listFile = CheckedListBox1.Items(0) & "3.txt"
+            Using reader As New System.IO.StreamReader(path & listFile)
                 Dim rowData As String '临时字符串
                 Do
                     rowData = reader.ReadLine '读文本到字符串
@@ -213,15 +213,15 @@ Partial Public Class Form3
         ComboBox1.Items.Clear()
         Form1.ToolStripComboBox1.Items.Clear()
         ListView1.Items.Clear()
-        Dim m3 As Double
+        Dim sizeMB As Double
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m3 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
-            m3 = Format(m3, "0.##")
+            sizeMB = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
-            ListView1.Items(i).SubItems.Add(m3 & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items(i))
         Next
@@ -280,32 +280,32 @@ Partial Public Class Form3
         End With
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        ' FileNames and SafeFileNames are paired by index, so files(i) is the display name for
-        ' path sfile(i).
-        sfile = OpenFileDialog1.FileNames '把选择的文件全路径赋予给数组
+        ' FileNames and SafeFileNames are paired by index, so fileNames(i) is the display name for
+        ' path filePaths(i).
+        filePaths = OpenFileDialog1.FileNames '把选择的文件全路径赋予给数组
 
-        files = OpenFileDialog1.SafeFileNames '把选择的文件短路径赋予给数组
+        fileNames = OpenFileDialog1.SafeFileNames '把选择的文件短路径赋予给数组
         '选好文件后,把它们添加当前的列表
-        For i As Integer = 0 To files.Count - 1
-            CheckedListBox2.Items.Add(files(i))
-            CheckedListBox3.Items.Add(sfile(i))
-            Form1.CheckedListBox2.Items.Add(files(i))
-            Form1.CheckedListBox3.Items.Add(sfile(i))
+        For i As Integer = 0 To fileNames.Count - 1
+            CheckedListBox2.Items.Add(fileNames(i))
+            CheckedListBox3.Items.Add(filePaths(i))
+            Form1.CheckedListBox2.Items.Add(fileNames(i))
+            Form1.CheckedListBox3.Items.Add(filePaths(i))
         Next
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.Items.Clear()
         Form1.ToolStripComboBox1.Items.Clear()
         ListView1.Items.Clear()
-        Dim m1 As Double
+        Dim sizeMB As Double
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m1 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
-            m1 = Format(m1, "0.##")
+            sizeMB = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
-            ListView1.Items(i).SubItems.Add(m1 & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items(i))
 
@@ -343,15 +343,15 @@ Partial Public Class Form3
         ComboBox1.Items.Clear()
         Form1.ToolStripComboBox1.Items.Clear()
         ListView1.Items.Clear()
-        Dim m1 As Double
+        Dim sizeMB As Double
         Dim fi As System.IO.FileInfo
         For i = 0 To CheckedListBox2.Items.Count - 1
             fi = New System.IO.FileInfo(CheckedListBox3.Items(i))
-            m1 = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
-            m1 = Format(m1, "0.##")
+            sizeMB = If(fi.Exists, fi.Length, 0) / 1024.0 / 1024.0
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items(i))
-            ListView1.Items(i).SubItems.Add(m1 & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items(i))
         Next

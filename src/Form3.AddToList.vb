@@ -16,15 +16,15 @@ Partial Public Class Form3
         ' The "2.txt" file receives titles from CheckedListBox2. The "3.txt" file below receives
         ' paths from CheckedListBox3 at the same indices. Each list file is named after the menu
         ' item's text.
-        ggh = listDir & ToolStripMenuItem5.Text & "2.txt"
+        listFile = listDir & ToolStripMenuItem5.Text & "2.txt"
         ' Form1.Label3 must hold an integer index, because the string is converted implicitly
         ' here. ComboBox1_SelectedIndexChanged writes the playing index there.
         Dim k As Integer = Form1.Label3.Text
-        Dim fif As New FileInfo(ggh)
+        Dim fif As New FileInfo(listFile)
         If fif.Exists Then
             ' An existing file is opened for append, so earlier entries are kept. Only a missing
             ' file is created fresh.
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 ' When no titles are checked, the song at index k is written in their place.
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(ListView1.Items(k).SubItems(1).Text)
                 If CheckedListBox2.CheckedItems.Count > 0 Then
@@ -49,10 +49,10 @@ Partial Public Class Form3
                 End Using
             End If
         End If
-        ggh = listDir & ToolStripMenuItem5.Text & "3.txt"
-        fif = New FileInfo(ggh)
+        listFile = listDir & ToolStripMenuItem5.Text & "3.txt"
+        fif = New FileInfo(listFile)
         If fif.Exists Then
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
                 If CheckedListBox2.CheckedItems.Count > 0 Then
                     ' The check states come from CheckedListBox2 while the items come from
@@ -83,11 +83,11 @@ Partial Public Class Form3
 
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
         Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
-        ggh = listDir & ToolStripMenuItem6.Text & "2.txt"
+        listFile = listDir & ToolStripMenuItem6.Text & "2.txt"
         Dim k As Integer = Form1.Label3.Text
-        Dim fif As New FileInfo(ggh)
+        Dim fif As New FileInfo(listFile)
         If fif.Exists Then
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(ListView1.Items(k).SubItems(1).Text)
                 If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1
@@ -111,10 +111,10 @@ Partial Public Class Form3
                 End Using
             End If
         End If
-        ggh = listDir & ToolStripMenuItem6.Text & "3.txt"
-        fif = New FileInfo(ggh)
+        listFile = listDir & ToolStripMenuItem6.Text & "3.txt"
+        fif = New FileInfo(listFile)
         If fif.Exists Then
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
                 If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1
@@ -142,11 +142,11 @@ Partial Public Class Form3
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
-        ggh = listDir & ToolStripMenuItem4.Text & "2.txt"
+        listFile = listDir & ToolStripMenuItem4.Text & "2.txt"
         Dim k As Integer = Form1.Label3.Text
-        Dim fif As New FileInfo(ggh)
+        Dim fif As New FileInfo(listFile)
         If fif.Exists Then
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(ListView1.Items(k).SubItems(1).Text)
                 If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1
@@ -170,10 +170,10 @@ Partial Public Class Form3
                 End Using
             End If
         End If
-        ggh = listDir & ToolStripMenuItem4.Text & "3.txt"
-        fif = New FileInfo(ggh)
+        listFile = listDir & ToolStripMenuItem4.Text & "3.txt"
+        fif = New FileInfo(listFile)
         If fif.Exists Then
-            Using sw As StreamWriter = New StreamWriter(ggh, True)
+            Using sw As StreamWriter = New StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then sw.WriteLine(CheckedListBox3.Items(k))
                 If CheckedListBox2.CheckedItems.Count > 0 Then
                     For b = 0 To CheckedListBox2.Items.Count - 1

@@ -10,21 +10,21 @@ Partial Public Class Form3
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
 
-    Dim ggh As String
+    Dim listFile As String
     Private Sub 新建列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建列表ToolStripMenuItem.Click
-        Dim dd As String
+        Dim listDir As String
         ' Playlists live in the "JBXXHLB" folder under the first entry of Form1.ListBox1. That
         ' list must hold an item, or this line throws.
-        dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
+        listDir = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         ' InputBox returns an empty string on Cancel, so Cancel or a blank name exits before any
         ' file is written.
-        ob = InputBox("请输入新列表名字！", "新建列表。", "我的最爱")
-        If Len(ob) = 0 Then Exit Sub
+        newListName = InputBox("请输入新列表名字！", "新建列表。", "我的最爱")
+        If Len(newListName) = 0 Then Exit Sub
         ' These writes save the list that is still selected, not the new one. Each list is kept as
         ' three files: name+"2.txt" holds song names, name+"3.txt" holds song paths, and
         ' name+"4.txt" holds one line.
-        ggh = CheckedListBox1.SelectedItem & "2.txt"
-            Dim fi As New FileInfo(dd & ggh)
+        listFile = CheckedListBox1.SelectedItem & "2.txt"
+            Dim fi As New FileInfo(listDir & listFile)
             ' Both branches replace the whole file with the current items, one per line.
             If fi.Exists = False Then
                 '创建一个文件
@@ -36,7 +36,7 @@ Partial Public Class Form3
                 Next
                 a.Close()
             ElseIf fi.Exists Then
-                Using b As New StreamWriter(dd & ggh)
+                Using b As New StreamWriter(listDir & listFile)
                     Dim t As Integer
                     For t = 0 To CheckedListBox2.Items.Count - 1
                         b.WriteLine(CheckedListBox2.Items(t))
@@ -44,8 +44,8 @@ Partial Public Class Form3
                     b.Close()
                 End Using
             End If
-        ggh = CheckedListBox1.SelectedItem & "3.txt"
-        fi = New FileInfo(dd & ggh)
+        listFile = CheckedListBox1.SelectedItem & "3.txt"
+        fi = New FileInfo(listDir & listFile)
         If fi.Exists = False Then
             '创建一个文件
             Dim a As StreamWriter
@@ -56,7 +56,7 @@ Partial Public Class Form3
             Next
             a.Close()
         ElseIf fi.Exists Then
-            Using b As New StreamWriter(dd & ggh)
+            Using b As New StreamWriter(listDir & listFile)
                 Dim t As Integer
                 For t = 0 To CheckedListBox3.Items.Count - 1
                     b.WriteLine(CheckedListBox3.Items(t))
@@ -64,8 +64,8 @@ Partial Public Class Form3
                 b.Close()
             End Using
         End If
-        ggh = CheckedListBox1.SelectedItem & "4.txt"
-        fi = New FileInfo(dd & ggh)
+        listFile = CheckedListBox1.SelectedItem & "4.txt"
+        fi = New FileInfo(listDir & listFile)
         If fi.Exists = False Then
             '创建一个文件
             Dim a As StreamWriter
@@ -73,14 +73,14 @@ Partial Public Class Form3
             a.WriteLine(Form1.Label3.Text)
             a.Close()
         ElseIf fi.Exists Then
-            Using b As New StreamWriter(dd & ggh)
+            Using b As New StreamWriter(listDir & listFile)
                 b.WriteLine(Form1.Label3.Text)
                 b.Close()
             End Using
         End If
         ' The new name goes last in both windows, so the last index selects it.
-        CheckedListBox1.Items.Add(ob)
-        Form1.CheckedListBox1.Items.Add(ob)
+        CheckedListBox1.Items.Add(newListName)
+        Form1.CheckedListBox1.Items.Add(newListName)
         CheckedListBox1.SelectedIndex = CheckedListBox1.Items.Count - 1
         ' This uses this form's count for Form1's list, so both lists must hold the same items in
         ' the same order.
@@ -99,14 +99,14 @@ Partial Public Class Form3
         If CheckedListBox1.Items.Count > 1 Then
         RadioButton3.Checked = False
         Form1.RadioButton6.Checked = False
-        Using fis As New StreamWriter(dd & "j.txt")
+        Using fis As New StreamWriter(listDir & "j.txt")
             fis.WriteLine(CheckedListBox1.Items.Count - 1)
             fis.Close()
         End Using
         ElseIf CheckedListBox1.Items.Count = 1 Then
             RadioButton3.Checked = True
             Form1.RadioButton6.Checked = True
-            Using fis As New StreamWriter(dd & "j.txt")
+            Using fis As New StreamWriter(listDir & "j.txt")
                 fis.WriteLine("")
                 fis.Close()
             End Using
@@ -115,16 +115,16 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 删除列表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除列表ToolStripMenuItem.Click
-        Dim dd As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
-        ggh = CheckedListBox1.SelectedItem & "2.txt"
-        Dim fi As New FileInfo(dd & ggh)
+        Dim listDir As String = Form1.ListBox1.Items(0) & "\JBXXHLB\"
+        listFile = CheckedListBox1.SelectedItem & "2.txt"
+        Dim fi As New FileInfo(listDir & listFile)
         ' FileInfo.Delete does not throw when the file is absent.
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "3.txt"
-        fi = New FileInfo(dd & ggh)
+        listFile = CheckedListBox1.SelectedItem & "3.txt"
+        fi = New FileInfo(listDir & listFile)
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "4.txt"
-        fi = New FileInfo(dd & ggh)
+        listFile = CheckedListBox1.SelectedItem & "4.txt"
+        fi = New FileInfo(listDir & listFile)
         fi.Delete()
         CheckedListBox1.Items.Remove(CheckedListBox1.SelectedItem)
         ' Form1's list is trimmed through its own selection, which must match this form's.
@@ -139,23 +139,23 @@ Partial Public Class Form3
         '播放列表播放功能
         If CheckedListBox1.Items.Count > 0 Then
             Dim t, n As Integer
-            Dim ddd As String
-            ggh = CheckedListBox1.Items(0) & "2.txt"
+            Dim songName As String
+            listFile = CheckedListBox1.Items(0) & "2.txt"
             Form1.ToolStripComboBox1.BeginUpdate()
             ComboBox1.BeginUpdate()
-            Using pt As New StreamReader(dd & ggh)
+            Using reader As New StreamReader(listDir & listFile)
                 Do
-                    ddd = pt.ReadLine()
+                    songName = reader.ReadLine()
                     ' Blank lines are skipped. The final ReadLine returns Nothing, Len gives 0, so
                     ' that value is never added.
-                    If Len(ddd) > 0 Then
-                        CheckedListBox2.Items.Add(ddd)
-                        Form1.CheckedListBox2.Items.Add(ddd)
-                        Form1.ToolStripComboBox1.Items.Add(ddd)
-                        ComboBox1.Items.Add(ddd)
+                    If Len(songName) > 0 Then
+                        CheckedListBox2.Items.Add(songName)
+                        Form1.CheckedListBox2.Items.Add(songName)
+                        Form1.ToolStripComboBox1.Items.Add(songName)
+                        ComboBox1.Items.Add(songName)
                     End If
-                Loop Until ddd Is Nothing
-                pt.Close()
+                Loop Until songName Is Nothing
+                reader.Close()
             End Using
             ComboBox1.EndUpdate()
             Form1.ToolStripComboBox1.EndUpdate()
@@ -165,17 +165,17 @@ Partial Public Class Form3
                 ComboBox1.SelectedIndex = 0
                 CheckedListBox2.SelectedIndex = 0
             End If
-            ggh = CheckedListBox1.Items(0) & "3.txt"
-            Using ptt As New StreamReader(dd & ggh)
-                Dim dddd As String
+            listFile = CheckedListBox1.Items(0) & "3.txt"
+            Using reader As New StreamReader(listDir & listFile)
+                Dim songPath As String
                 Do
-                    dddd = ptt.ReadLine()
-                    If Len(dddd) > 0 Then
-                        CheckedListBox3.Items.Add(dddd)
-                        Form1.CheckedListBox3.Items.Add(dddd)
+                    songPath = reader.ReadLine()
+                    If Len(songPath) > 0 Then
+                        CheckedListBox3.Items.Add(songPath)
+                        Form1.CheckedListBox3.Items.Add(songPath)
                     End If
-                Loop Until dddd Is Nothing
-                ptt.Close()
+                Loop Until songPath Is Nothing
+                reader.Close()
             End Using
             ' n is the number of paths, so up to one pass runs for each and every missing one goes.
             ' Exit For stops at the first path whose file is missing, because removing an item
@@ -223,29 +223,29 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 重命名ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重命名ToolStripMenuItem.Click
-        Dim dd As String
-        dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
+        Dim listDir As String
+        listDir = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         Dim I, T As Integer
         I = CheckedListBox1.SelectedIndex + 2
         T = CheckedListBox1.SelectedIndex
-        Dim b = InputBox("请输入新的列表名字！", "列表重命名！", CheckedListBox1.SelectedItem)
-        If Len(b) = 0 Then Exit Sub
-        ggh = CheckedListBox1.SelectedItem & "2.txt"
-        Dim fi As New FileInfo(dd & ggh)
+        Dim newName = InputBox("请输入新的列表名字！", "列表重命名！", CheckedListBox1.SelectedItem)
+        If Len(newName) = 0 Then Exit Sub
+        listFile = CheckedListBox1.SelectedItem & "2.txt"
+        Dim fi As New FileInfo(listDir & listFile)
         ' CopyTo throws if the target name already exists. That stops the rename before the old
         ' file is deleted. A list made in this session has no files yet, and none are copied.
-        If fi.Exists Then fi.CopyTo(dd & "\" & b & "2.txt")
+        If fi.Exists Then fi.CopyTo(listDir & "\" & newName & "2.txt")
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "3.txt"
-        fi = New FileInfo(dd & ggh)
-        If fi.Exists Then fi.CopyTo(dd & "\" & b & "3.txt")
+        listFile = CheckedListBox1.SelectedItem & "3.txt"
+        fi = New FileInfo(listDir & listFile)
+        If fi.Exists Then fi.CopyTo(listDir & "\" & newName & "3.txt")
         fi.Delete()
-        ggh = CheckedListBox1.SelectedItem & "4.txt"
-        fi = New FileInfo(dd & ggh)
-        If fi.Exists Then fi.CopyTo(dd & "\" & b & "4.txt")
+        listFile = CheckedListBox1.SelectedItem & "4.txt"
+        fi = New FileInfo(listDir & listFile)
+        If fi.Exists Then fi.CopyTo(listDir & "\" & newName & "4.txt")
         fi.Delete()
-        CheckedListBox1.Items.Add(b)
-        Form1.CheckedListBox1.Items.Add(b)
+        CheckedListBox1.Items.Add(newName)
+        Form1.CheckedListBox1.Items.Add(newName)
         ' Remove takes the first equal item, so list names must be unique.
         CheckedListBox1.Items.Remove(CheckedListBox1.Items(T))
         Form1.CheckedListBox1.Items.Remove(Form1.CheckedListBox1.Items(T))
@@ -263,27 +263,27 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 重命名ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重命名ToolStripMenuItem1.Click
-        Dim dd As String
-        dd = Form1.ListBox1.Items(0) & "\JBXXHLB\"
+        Dim listDir As String
+        listDir = Form1.ListBox1.Items(0) & "\JBXXHLB\"
         Dim I, T As Integer
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         Dim p As Integer = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
         I = ListView1.Items.IndexOf(ListView1.SelectedItems(0)) + 2
-        Dim b = InputBox("请输入新的歌名！", "歌名重命名！", ListView1.SelectedItems(0).SubItems(1).Text)
-        If Len(b) = 0 Then Exit Sub
-        Dim u As New FileInfo(CheckedListBox3.Items(p))
-        Dim bj As String = System.IO.Path.GetDirectoryName(CheckedListBox3.Items(p))
+        Dim newName = InputBox("请输入新的歌名！", "歌名重命名！", ListView1.SelectedItems(0).SubItems(1).Text)
+        If Len(newName) = 0 Then Exit Sub
+        Dim songFile As New FileInfo(CheckedListBox3.Items(p))
+        Dim newPath As String = System.IO.Path.GetDirectoryName(CheckedListBox3.Items(p))
         ' The file keeps its folder and original extension, and any extension typed is dropped.
         ' For example, D:\m\a.mp3 with "b.wav" becomes D:\m\b.mp3, while the shown name stays
         ' "b.wav".
-        bj = bj & "\" & System.IO.Path.GetFileNameWithoutExtension(b) & System.IO.Path.GetExtension(CheckedListBox3.Items(p))
-        CheckedListBox3.Items.Add(bj)
-        Form1.CheckedListBox3.Items.Add(bj)
+        newPath = newPath & "\" & System.IO.Path.GetFileNameWithoutExtension(newName) & System.IO.Path.GetExtension(CheckedListBox3.Items(p))
+        CheckedListBox3.Items.Add(newPath)
+        Form1.CheckedListBox3.Items.Add(newPath)
         ' CopyTo throws if a file with the new name already exists.
-        u.CopyTo(bj)
-        u.Delete()
-        CheckedListBox2.Items.Add(b)
-        Form1.CheckedListBox2.Items.Add(b)
+        songFile.CopyTo(newPath)
+        songFile.Delete()
+        CheckedListBox2.Items.Add(newName)
+        Form1.CheckedListBox2.Items.Add(newName)
         CheckedListBox2.Items.RemoveAt(p)
         CheckedListBox3.Items.RemoveAt(p)
         Form1.CheckedListBox2.Items.RemoveAt(p)

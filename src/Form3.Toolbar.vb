@@ -2,7 +2,7 @@ Imports System.IO
 Partial Public Class Form3
     Inherits System.Windows.Forms.Form
 
-    Public ob As Object
+    Public newListName As Object
     Private Sub ToolStripSplitButton3_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton3.ButtonClick
         Dim i As Integer
         Dim fl As FileInfo
@@ -14,13 +14,13 @@ Partial Public Class Form3
             .Filter = "音频文件(*.mp3;*.wav;*.wma;*.au;*.aif)|*.mp3;*.wav;*.wma;*.au;*.aif|所有文件(*.*)|*.*"
         End With
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        sfile = OpenFileDialog1.FileNames
-        files = OpenFileDialog1.SafeFileNames
-        For i = 0 To files.Count - 1
-            CheckedListBox2.Items.Add(files(i))
-            CheckedListBox3.Items.Add(sfile(i))
-            Form1.CheckedListBox2.Items.Add(files(i))
-            Form1.CheckedListBox3.Items.Add(sfile(i))
+        filePaths = OpenFileDialog1.FileNames
+        fileNames = OpenFileDialog1.SafeFileNames
+        For i = 0 To fileNames.Count - 1
+            CheckedListBox2.Items.Add(fileNames(i))
+            CheckedListBox3.Items.Add(filePaths(i))
+            Form1.CheckedListBox2.Items.Add(fileNames(i))
+            Form1.CheckedListBox3.Items.Add(filePaths(i))
         Next
         ' BeginUpdate is paired with EndUpdate to hold redraw while both combo boxes are refilled.
         ComboBox1.BeginUpdate()
@@ -46,17 +46,17 @@ Partial Public Class Form3
         ComboBox1.EndUpdate()
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        Dim y As String
+        Dim listDir As String
         ' The data folder is the first item of Form1.ListBox1 followed by \JBXXHLB\.
-        y = Form1.ListBox1.Items(0) & "\JBXXHLB\"
-        ob = InputBox("请输入新列表名字！", "新建列表。", "我的最爱")
+        listDir = Form1.ListBox1.Items(0) & "\JBXXHLB\"
+        newListName = InputBox("请输入新列表名字！", "新建列表。", "我的最爱")
         Dim i As Integer
         ' Cancel or an empty name leaves the current list and all files untouched.
-        If Len(ob) = 0 Then Exit Sub
+        If Len(newListName) = 0 Then Exit Sub
         ' The current list is saved under the name selected in CheckedListBox1, the list being
         ' left, not under the new name. Suffix 2 holds display names, 3 full paths, 4 a position.
-        ggh = CheckedListBox1.SelectedItem & "2.txt"
-        Dim fl As New FileInfo(y & ggh)
+        listFile = CheckedListBox1.SelectedItem & "2.txt"
+        Dim fl As New FileInfo(listDir & listFile)
         If fl.Exists = False Then
             Dim sw As StreamWriter = fl.CreateText
             For i = 0 To CheckedListBox2.Items.Count - 1
@@ -66,15 +66,15 @@ Partial Public Class Form3
         ElseIf fl.Exists Then
             ' A StreamWriter opened on a path replaces that file, so an existing file is
             ' overwritten just as a new one is written.
-            Using sr As New StreamWriter(y & ggh)
+            Using sr As New StreamWriter(listDir & listFile)
                 For i = 0 To CheckedListBox2.Items.Count - 1
                     sr.WriteLine(CheckedListBox2.Items(i))
                 Next
                 sr.Close()
             End Using
         End If
-        ggh = CheckedListBox1.SelectedItem & "3.txt"
-        fl = New FileInfo(y & ggh)
+        listFile = CheckedListBox1.SelectedItem & "3.txt"
+        fl = New FileInfo(listDir & listFile)
         If fl.Exists = False Then
             Dim sw As StreamWriter = fl.CreateText
             For i = 0 To CheckedListBox3.Items.Count - 1
@@ -82,27 +82,27 @@ Partial Public Class Form3
             Next
             sw.Close()
         ElseIf fl.Exists Then
-            Using sr As New StreamWriter(y & ggh)
+            Using sr As New StreamWriter(listDir & listFile)
                 For i = 0 To CheckedListBox3.Items.Count - 1
                     sr.WriteLine(CheckedListBox3.Items(i))
                 Next
                 sr.Close()
             End Using
         End If
-        ggh = CheckedListBox1.SelectedItem & "4.txt"
-        fl = New FileInfo(y & ggh)
+        listFile = CheckedListBox1.SelectedItem & "4.txt"
+        fl = New FileInfo(listDir & listFile)
         If fl.Exists = False Then
             Dim sw As StreamWriter = fl.CreateText
             sw.WriteLine(Form1.Label3.Text)
             sw.Close()
         ElseIf fl.Exists Then
-            Using sr As New StreamWriter(y & ggh)
+            Using sr As New StreamWriter(listDir & listFile)
                 sr.WriteLine(Form1.Label3.Text)
                 sr.Close()
             End Using
         End If
-        CheckedListBox1.Items.Add(ob)
-        Form1.CheckedListBox1.Items.Add(ob)
+        CheckedListBox1.Items.Add(newListName)
+        Form1.CheckedListBox1.Items.Add(newListName)
         CheckedListBox1.SelectedIndex = CheckedListBox1.Items.Count - 1
         ' This uses this form's count for Form1's list, so both lists of names must stay the same
         ' length.
@@ -121,14 +121,14 @@ Partial Public Class Form3
         If CheckedListBox1.Items.Count > 1 Then
             RadioButton3.Checked = False
             Form1.RadioButton6.Checked = False
-            Using sw1 As New StreamWriter(y & "j.txt")
+            Using sw1 As New StreamWriter(listDir & "j.txt")
                 sw1.WriteLine(CheckedListBox1.Items.Count - 1)
                 sw1.Close()
             End Using
         ElseIf CheckedListBox1.Items.Count = 1 Then
             RadioButton3.Checked = True
             Form1.RadioButton6.Checked = True
-            Using sw1 As New StreamWriter(y & "j.txt")
+            Using sw1 As New StreamWriter(listDir & "j.txt")
                 sw1.WriteLine("")
                 sw1.Close()
             End Using
@@ -171,15 +171,15 @@ Partial Public Class Form3
     End Sub
 
     Private Sub ToolStripSplitButton4_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSplitButton4.ButtonClick
-        Dim mygh As Integer
+        Dim row As Integer
         ' With no row selected nothing happens. The row's index is removed from all four
         ' parallel lists, and then every view is rebuilt.
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
-        mygh = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
-        CheckedListBox3.Items.RemoveAt(mygh)
-        Form1.CheckedListBox3.Items.RemoveAt(mygh)
-        Form1.CheckedListBox2.Items.RemoveAt(mygh)
-        CheckedListBox2.Items.RemoveAt(mygh)
+        row = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
+        CheckedListBox3.Items.RemoveAt(row)
+        Form1.CheckedListBox3.Items.RemoveAt(row)
+        Form1.CheckedListBox2.Items.RemoveAt(row)
+        CheckedListBox2.Items.RemoveAt(row)
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.Items.Clear()
@@ -203,15 +203,15 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 从列表移除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 从列表移除ToolStripMenuItem.Click
-        Dim mygh As Integer
+        Dim row As Integer
         ' With no row selected nothing happens. The same index is removed from all four lists,
         ' and then the views are rebuilt.
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
-        mygh = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
-        CheckedListBox3.Items.RemoveAt(mygh)
-        Form1.CheckedListBox3.Items.RemoveAt(mygh)
-        Form1.CheckedListBox2.Items.RemoveAt(mygh)
-        CheckedListBox2.Items.RemoveAt(mygh)
+        row = ListView1.Items.IndexOf(ListView1.SelectedItems.Item(0))
+        CheckedListBox3.Items.RemoveAt(row)
+        Form1.CheckedListBox3.Items.RemoveAt(row)
+        Form1.CheckedListBox2.Items.RemoveAt(row)
+        CheckedListBox2.Items.RemoveAt(row)
         Form1.ToolStripComboBox1.BeginUpdate()
         ComboBox1.BeginUpdate()
         Form1.ToolStripComboBox1.Items.Clear()

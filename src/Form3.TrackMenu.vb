@@ -11,11 +11,11 @@ Partial Public Class Form3
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' Both hold the last Add selection in matching order: files has bare names and sfile has full
+    ''' Both hold the last Add selection in matching order: fileNames has bare names and filePaths has full
     ''' paths.
     ''' </summary>
-    Dim files() As String
-    Dim sfile() As String
+    Dim fileNames() As String
+    Dim filePaths() As String
 
 
     Private Sub 删除文件ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除文件ToolStripMenuItem.Click
@@ -24,10 +24,10 @@ Partial Public Class Form3
         ' checked lists because ListView1 is rebuilt from them in the same order.
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
-        Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
+        Dim songFile As New System.IO.FileInfo(CheckedListBox3.Items(si))
         ' The file is deleted before any list changes. If Delete throws, the lists still match the
         ' disk.
-        myfileg.Delete()
+        songFile.Delete()
         ' The entry at si goes, even where another track has the same name.
         CheckedListBox2.Items.RemoveAt(si)
         CheckedListBox3.Items.RemoveAt(si)
@@ -44,16 +44,16 @@ Partial Public Class Form3
         ' CheckedListBox2 and CheckedListBox3.
         ListView1.Items.Clear()
         For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
-            Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
+            Dim trackFile As New System.IO.FileInfo(CheckedListBox3.Items(i))
             ' The ^ binds before /, so this is Length / 1048576: 3,670,016 bytes gives 3.5, shown
             ' as "3.5M".
-            Dim myfilg As Double = If(myfilh.Exists, myfilh.Length, 0) / 1024 ^ 2
+            Dim sizeMB As Double = If(trackFile.Exists, trackFile.Length, 0) / 1024 ^ 2
             ' Format returns a string that is converted back to Double. This trims to two decimals:
             ' 5 shows as "5M", 0.25 as "0.25M", and a file under 5 KB or no longer on disk as "0M".
-            myfilg = Format(myfilg, "0.##")
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
-            ListView1.Items(i).SubItems.Add(myfilg & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
         Next
@@ -63,7 +63,7 @@ Partial Public Class Form3
     End Sub
 
     Private Sub 转存ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 转存ToolStripMenuItem.Click
-        Dim sfileg As String
+        Dim savePath As String
         Dim si As Integer
         If ListView1.SelectedItems.Count = 0 Then Exit Sub
         si = ListView1.Items.IndexOf(ListView1.SelectedItems(0))
@@ -75,11 +75,11 @@ Partial Public Class Form3
             .CheckPathExists = True
         End With
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            sfileg = SaveFileDialog1.FileName
-            If sfileg <> "" Then
-                Dim myfileg As New System.IO.FileInfo(CheckedListBox3.Items(si))
+            savePath = SaveFileDialog1.FileName
+            If savePath <> "" Then
+                Dim songFile As New System.IO.FileInfo(CheckedListBox3.Items(si))
                 ' The dialog has already asked before an existing file is replaced.
-                myfileg.CopyTo(sfileg, True)
+                songFile.CopyTo(savePath, True)
             End If
         End If
     End Sub
@@ -97,16 +97,16 @@ Partial Public Class Form3
             Return
         End If
         ' FileNames and SafeFileNames come back in the same order with the same length, so
-        ' sfile(i) is the full path of files(i).
-        sfile = OpenFileDialog1.FileNames
-        files = OpenFileDialog1.SafeFileNames
+        ' filePaths(i) is the full path of fileNames(i).
+        filePaths = OpenFileDialog1.FileNames
+        fileNames = OpenFileDialog1.SafeFileNames
         ' Names and paths are appended together, locally and on Form1, so all four lists grow in
         ' step.
-        For i As Integer = 0 To files.Count - 1 Step 1
-            CheckedListBox2.Items.Add(files(i))
-            CheckedListBox3.Items.Add(sfile(i))
-            Form1.CheckedListBox2.Items.Add(files(i))
-            Form1.CheckedListBox3.Items.Add(sfile(i))
+        For i As Integer = 0 To fileNames.Count - 1 Step 1
+            CheckedListBox2.Items.Add(fileNames(i))
+            CheckedListBox3.Items.Add(filePaths(i))
+            Form1.CheckedListBox2.Items.Add(fileNames(i))
+            Form1.CheckedListBox3.Items.Add(filePaths(i))
         Next
 
         ComboBox1.BeginUpdate()
@@ -115,12 +115,12 @@ Partial Public Class Form3
         Form1.ToolStripComboBox1.Items.Clear()
         ListView1.Items.Clear()
         For i As Integer = 0 To CheckedListBox2.Items.Count - 1 Step 1
-            Dim myfilh As New System.IO.FileInfo(CheckedListBox3.Items(i))
-            Dim myfilg As Double = If(myfilh.Exists, myfilh.Length, 0) / 1024 ^ 2
-            myfilg = Format(myfilg, "0.##")
+            Dim trackFile As New System.IO.FileInfo(CheckedListBox3.Items(i))
+            Dim sizeMB As Double = If(trackFile.Exists, trackFile.Length, 0) / 1024 ^ 2
+            sizeMB = Format(sizeMB, "0.##")
             ListView1.Items.Add(i + 1)
             ListView1.Items(i).SubItems.Add(CheckedListBox2.Items.Item(i))
-            ListView1.Items(i).SubItems.Add(myfilg & "M")
+            ListView1.Items(i).SubItems.Add(sizeMB & "M")
             ComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
             Form1.ToolStripComboBox1.Items.Add(CheckedListBox2.Items.Item(i))
         Next
@@ -173,9 +173,9 @@ Partial Public Class Form3
         Next
         ' The menu shows at most five playlists. With zero or more than five checked, no branch
         ' runs and the items keep their previous text and visibility.
-        Dim sg As Integer = CheckedListBox1.CheckedItems.Count
-        If sg = 1 Then
-            ' Texts are taken from the sg items starting at si. This expects the checked playlists
+        Dim checkedLists As Integer = CheckedListBox1.CheckedItems.Count
+        If checkedLists = 1 Then
+            ' Texts are taken from the checkedLists items starting at si. This expects the checked playlists
             ' to sit next to each other.
             ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
             ToolStripMenuItem2.Visible = True
@@ -183,7 +183,7 @@ Partial Public Class Form3
             ToolStripMenuItem4.Visible = False
             ToolStripMenuItem5.Visible = False
             ToolStripMenuItem6.Visible = False
-        ElseIf sg = 2 Then
+        ElseIf checkedLists = 2 Then
             ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
             ToolStripMenuItem2.Visible = True
             ToolStripMenuItem3.Text = CheckedListBox1.Items(si + 1)
@@ -191,7 +191,7 @@ Partial Public Class Form3
             ToolStripMenuItem4.Visible = False
             ToolStripMenuItem5.Visible = False
             ToolStripMenuItem6.Visible = False
-        ElseIf sg = 3 Then
+        ElseIf checkedLists = 3 Then
             ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
             ToolStripMenuItem2.Visible = True
 
@@ -203,7 +203,7 @@ Partial Public Class Form3
 
             ToolStripMenuItem5.Visible = False
             ToolStripMenuItem6.Visible = False
-        ElseIf sg = 4 Then
+        ElseIf checkedLists = 4 Then
             ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
             ToolStripMenuItem2.Visible = True
 
@@ -217,7 +217,7 @@ Partial Public Class Form3
             ToolStripMenuItem5.Visible = True
 
             ToolStripMenuItem6.Visible = False
-        ElseIf sg = 5 Then
+        ElseIf checkedLists = 5 Then
             ToolStripMenuItem2.Text = CheckedListBox1.Items(si)
             ToolStripMenuItem2.Visible = True
 
@@ -305,13 +305,13 @@ Partial Public Class Form3
         ' Each playlist is a pair of files under the folder in Form1.ListBox1's first item.
         ' "<name>2.txt" gets track names and "<name>3.txt" gets full paths, one per line, so line
         ' n of one matches line n of the other.
-        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "2.txt"
+        listFile = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "2.txt"
         ' The index of the track last started by the play handler. The conversion from label text
         ' throws if the label is empty or not a number.
         Dim pr As Integer = Form1.Label3.Text
-        Dim fInfo As New System.IO.FileInfo(ggh)
+        Dim fInfo As New System.IO.FileInfo(listFile)
         If fInfo.Exists() = True Then
-            Using wrf As New System.IO.StreamWriter(ggh, True)
+            Using wrf As New System.IO.StreamWriter(listFile, True)
                 ' With nothing checked, only the playing track is appended. Otherwise every
                 ' checked track is appended in list order.
                 If CheckedListBox2.CheckedItems.Count = 0 Then
@@ -344,11 +344,11 @@ Partial Public Class Form3
         End If
 
 
-        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "3.txt"
+        listFile = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem2.Text & "3.txt"
 
-        fInfo = New System.IO.FileInfo(ggh)
+        fInfo = New System.IO.FileInfo(listFile)
         If fInfo.Exists() = True Then
-            Using wrf As New System.IO.StreamWriter(ggh, True)
+            Using wrf As New System.IO.StreamWriter(listFile, True)
                 ' This tests CheckedListBox2's checks, as the names file above does, so the two
                 ' files stay line-aligned.
                 If CheckedListBox2.CheckedItems.Count = 0 Then
@@ -381,11 +381,11 @@ Partial Public Class Form3
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem3.Click
         ' Same as ToolStripMenuItem2_Click, but for the playlist named on ToolStripMenuItem3.
-        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "2.txt"
+        listFile = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "2.txt"
         Dim pr As Integer = Form1.Label3.Text
-        Dim fInfo As New System.IO.FileInfo(ggh)
+        Dim fInfo As New System.IO.FileInfo(listFile)
         If fInfo.Exists() = True Then
-            Using wrf As New System.IO.StreamWriter(ggh, True)
+            Using wrf As New System.IO.StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(ListView1.Items.Item(pr).SubItems(1).Text)
                 ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
@@ -412,10 +412,10 @@ Partial Public Class Form3
                 wrf.Close()
             End Using
         End If
-        ggh = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "3.txt"
-        fInfo = New System.IO.FileInfo(ggh)
+        listFile = Form1.ListBox1.Items.Item(0) & "\JBXXHLB\" & ToolStripMenuItem3.Text & "3.txt"
+        fInfo = New System.IO.FileInfo(listFile)
         If fInfo.Exists() = True Then
-            Using wrf As New System.IO.StreamWriter(ggh, True)
+            Using wrf As New System.IO.StreamWriter(listFile, True)
                 If CheckedListBox2.CheckedItems.Count = 0 Then
                     wrf.WriteLine(CheckedListBox3.Items(pr))
                 ElseIf CheckedListBox2.CheckedItems.Count > 0 Then
