@@ -510,29 +510,29 @@ Partial Public Class Form1
 #End Region
 #Region "右击菜单控件"
     ' The address typed into 打开URL.
-    Dim file As String
+    Dim address As String
     Private Sub 打开URLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打开URLToolStripMenuItem.Click
-        file = InputBox("请输入网址！", "打开URL！")
+        address = InputBox("请输入网址！", "打开URL！")
         ' InputBox returns an empty string on Cancel, so cancelling does nothing.
-        If Len(file) = 0 Then
+        If Len(address) = 0 Then
             Exit Sub
-        ElseIf file.Substring(file.LastIndexOf(".") + 1) = "mp3" Then
-            AxWindowsMediaPlayer1.URL = file
+        ElseIf address.Substring(address.LastIndexOf(".") + 1) = "mp3" Then
+            AxWindowsMediaPlayer1.URL = address
             Timer2.Enabled = True
             AxWindowsMediaPlayer1.Ctlcontrols.play()
         Else
             Form6.Show()
-            Form6.WebBrowser1.Navigate(file)
+            Form6.WebBrowser1.Navigate(address)
         End If
     End Sub
     Private Sub 网上搜歌ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 网上搜歌ToolStripMenuItem.Click
         Dim s As String
         Dim encoder As New _8JZ.Class1
-        Dim g As Object
-        g = InputBox("请输入要搜索的歌曲名字。", "搜索歌曲！")
+        Dim songName As Object
+        songName = InputBox("请输入要搜索的歌曲名字。", "搜索歌曲！")
         ' The typed name goes through encoder.JZ before it is placed in the query string. An empty
         ' entry still opens the search page.
-        s = encoder.JZ(g)
+        s = encoder.JZ(songName)
         Dim URL = "http://music.yahoo.cn/s?q=" + s + "&m=0"
         Form6.Show()
         Form6.WebBrowser1.Navigate(URL)

@@ -532,7 +532,7 @@ Partial Public Class Form1
         songName = InputBox("请输入歌名！", "本地歌曲查找。")
         ' InputBox returns an empty string on Cancel, so Cancel and empty input both open nothing.
         If Len(songName) > 0 Then
-            Form7.chg = songName
+            Form7.songName = songName
             Form7.Show()
             Form7.Timer3.Enabled = True
         End If
@@ -544,7 +544,7 @@ Partial Public Class Form1
         If Len(songName) = 0 Then
             Exit Sub
         End If
-        Form7.chg = songName
+        Form7.songName = songName
         Form7.Show()
         Form7.Timer3.Enabled = True
     End Sub

@@ -140,12 +140,12 @@ Partial Public Class Form1
             sw.Close()
             ListBox1.Items.Add(CurDir())
         Else
-            Dim mystr As String
+            Dim line As String
             Using sr As New StreamReader("C:\WINDOWS\随我.txt", Encoding.UTF8)
                 Do
-                    mystr = sr.ReadLine
-                    If Len(mystr) > 0 Then ListBox1.Items.Add(mystr)
-                Loop Until mystr Is Nothing
+                    line = sr.ReadLine
+                    If Len(line) > 0 Then ListBox1.Items.Add(line)
+                Loop Until line Is Nothing
                 sr.Close()
             End Using
         End If
@@ -189,12 +189,12 @@ Partial Public Class Form1
             CheckedListBox1.SelectedIndex = 0
         Else
             If (fi.Exists) Then
-                Dim mystr As String
+                Dim line As String
                 Using sr As New StreamReader(dir + "l10.txt")
                     Do
-                        mystr = sr.ReadLine
-                        If Len(mystr) > 0 Then CheckedListBox1.Items.Add(mystr)
-                    Loop Until mystr Is Nothing
+                        line = sr.ReadLine
+                        If Len(line) > 0 Then CheckedListBox1.Items.Add(line)
+                    Loop Until line Is Nothing
                     sr.Close()
                 End Using
 
@@ -205,18 +205,18 @@ Partial Public Class Form1
                     CheckedListBox1.SelectedIndex = 0
                 Else
                     Try
-                        Dim ni As String
+                        Dim listFile As String
 
 
                         ' Only the first playlist is loaded at start. Both reads share one Try, so
                         ' a missing "<name>3.txt" leaves list 2 filled and list 3 empty.
                         CheckedListBox1.SelectedIndex = 0
-                        ni = CheckedListBox1.Items(0) & "2.txt"
-                        Using sr As New StreamReader(dir + ni)
+                        listFile = CheckedListBox1.Items(0) & "2.txt"
+                        Using sr As New StreamReader(dir + listFile)
                             Do
-                                mystr = sr.ReadLine
-                                If Len(mystr) > 0 Then CheckedListBox2.Items.Add(mystr)
-                            Loop Until mystr Is Nothing
+                                line = sr.ReadLine
+                                If Len(line) > 0 Then CheckedListBox2.Items.Add(line)
+                            Loop Until line Is Nothing
                             sr.Close()
                         End Using
                         ' Both statements after Then are conditional, so Label3 becomes "0" only
@@ -224,12 +224,12 @@ Partial Public Class Form1
                         If CheckedListBox2.Items.Count > 0 Then CheckedListBox2.SelectedIndex = 0 : Label3.Text = 0
 
 
-                        ni = CheckedListBox1.Items(0) & "3.txt"
-                        Using sr As New StreamReader(dir + ni)
+                        listFile = CheckedListBox1.Items(0) & "3.txt"
+                        Using sr As New StreamReader(dir + listFile)
                             Do
-                                mystr = sr.ReadLine
-                                If Len(mystr) > 0 Then CheckedListBox3.Items.Add(mystr)
-                            Loop Until mystr Is Nothing
+                                line = sr.ReadLine
+                                If Len(line) > 0 Then CheckedListBox3.Items.Add(line)
+                            Loop Until line Is Nothing
                             sr.Close()
                         End Using
 
@@ -246,8 +246,8 @@ Partial Public Class Form1
         ' removed from both.
         For o = 0 To 0
             For p = 0 To CheckedListBox3.Items.Count - 1
-                Dim PY As New FileInfo(CheckedListBox3.Items(p))
-                If Not PY.Exists Then
+                Dim trackFile As New FileInfo(CheckedListBox3.Items(p))
+                If Not trackFile.Exists Then
                     CheckedListBox2.Items.RemoveAt(p)
                     CheckedListBox3.Items.RemoveAt(p)
                     Exit For
@@ -312,11 +312,11 @@ Partial Public Class Form1
         ' ".MP3" is played too. A relative path resolves against the current directory.
         Dim cmdLine$ = Command().Trim(""""c)
 
-        Dim ex3 As String
+        Dim extension As String
 
-        ex3 = LCase(Path.GetExtension(cmdLine))
+        extension = LCase(Path.GetExtension(cmdLine))
         If Len(cmdLine) > 0 Then
-            If ex3 = ".mp3" Or ex3 = ".wma" Or ex3 = ".wav" Then
+            If extension = ".mp3" Or extension = ".wma" Or extension = ".wav" Then
 
 
                 AxWindowsMediaPlayer1.URL = Path.GetFullPath(cmdLine)

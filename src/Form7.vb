@@ -5,7 +5,7 @@
 Public Class Form7
 
     ' The song name to search for, set by Form1's 查找 and 本地查找.
-    Friend chg As String
+    Friend songName As String
 
     Private Sub Form7_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' The base folder is searched unless another one is picked.
@@ -14,7 +14,7 @@ Public Class Form7
 
     Private Sub Timer3_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer3.Tick
         Timer3.Enabled = False
-        TextBox1.Text = chg
+        TextBox1.Text = songName
         Button2.PerformClick()
     End Sub
 
