@@ -444,10 +444,10 @@ Partial Public Class Form1
         If Timer3.Enabled = True Or Timer9.Enabled = True Then
           If RadioButton10.Checked = False And RadioButton11.Checked = True Then
             If Label3.Text < CheckedListBox2.Items.Count - 1 Then
-              Form5.Timer8.Enabled = True 'run2
+              Form5.Timer8.Enabled = True
             ElseIf Label3.Text = CheckedListBox2.Items.Count - 1 Then
               If RadioButton3.Checked = True And RadioButton2.Checked = False And RadioButton1.Checked = False Then
-                Form5.Timer8.Enabled = True 'run2
+                Form5.Timer8.Enabled = True
               End If
             End If
           End If
